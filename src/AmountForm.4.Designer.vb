@@ -1,0 +1,51 @@
+Partial Class AmountForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Button16 As Button
+    Friend WithEvents TextBox7 As TextBox
+    Friend WithEvents Button19 As Button
+    Friend WithEvents TextBox8 As TextBox
+    Friend WithEvents Button23 As Button
+    Friend WithEvents Label25 As Label
+    Friend WithEvents DateTimePicker1 As DateTimePicker
+    Friend WithEvents BankComboBox As ComboBox
+    Friend WithEvents TextBox6 As TextBox
+    Friend WithEvents Button22 As Button
+    Friend WithEvents Label20 As Label
+    Friend WithEvents DateTimePicker2 As DateTimePicker
+    Friend WithEvents Button24 As Button
+    Friend WithEvents Label12 As Label
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Button60 As Button
+    Friend WithEvents Label18 As Label
+    Friend WithEvents Label19 As Label
+    Friend WithEvents Button65 As Button
+    Friend WithEvents TabPage3 As TabPage
+    Friend WithEvents Button57 As Button
+    Friend WithEvents Button55 As Button
+    Friend WithEvents CodeTextBox As TextBox
+    Friend WithEvents Button48 As Button
+    Friend WithEvents MersisTextBox As TextBox
+    Friend WithEvents Label32 As Label
+    Friend WithEvents RegistryNumberTextBox As TextBox
+    Friend WithEvents Label31 As Label
+    Friend WithEvents Button38 As Button
+    Friend WithEvents txt_web As TextBox
+    Friend WithEvents Label30 As Label
+    Friend WithEvents TaxNumberTextBox As TextBox
+    Friend WithEvents Label29 As Label
+    Friend WithEvents TaxOfficeTextBox As TextBox
+    Friend WithEvents Label28 As Label
+    Friend WithEvents TitleTextBox5 As TextBox
+    Friend WithEvents Label27 As Label
+    Friend WithEvents TitleTextBox4 As TextBox
+    Friend WithEvents Label26 As Label
+    Friend WithEvents TitleTextBox3 As TextBox
+    Friend WithEvents Label24 As Label
+    Friend WithEvents txt_baslik2 As TextBox
+    Friend WithEvents TitleTextBox1 As TextBox
+    Friend WithEvents Label16 As Label
+    Friend WithEvents Label14 As Label
+    Friend WithEvents Label9 As Label
+    Friend WithEvents ReceiptLimitTextBox As TextBox
+End Class

@@ -1,0 +1,53 @@
+Partial Class AmountForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txt_fislimit As TextBox
+    Friend WithEvents TabPage4 As TabPage
+    Friend WithEvents Button61 As Button
+    Friend WithEvents chk_dep12 As CheckBox
+    Friend WithEvents txt_dep12 As TextBox
+    Friend WithEvents cmb_dep12 As ComboBox
+    Friend WithEvents chk_dep11 As CheckBox
+    Friend WithEvents txt_dep11 As TextBox
+    Friend WithEvents cmb_dep11 As ComboBox
+    Friend WithEvents chk_dep10 As CheckBox
+    Friend WithEvents txt_dep10 As TextBox
+    Friend WithEvents cmb_dep10 As ComboBox
+    Friend WithEvents chk_dep9 As CheckBox
+    Friend WithEvents txt_dep9 As TextBox
+    Friend WithEvents cmb_dep9 As ComboBox
+    Friend WithEvents chk_dep8 As CheckBox
+    Friend WithEvents chk_dep7 As CheckBox
+    Friend WithEvents chk_dep6 As CheckBox
+    Friend WithEvents chk_dep5 As CheckBox
+    Friend WithEvents chk_dep4 As CheckBox
+    Friend WithEvents chk_dep3 As CheckBox
+    Friend WithEvents chk_dep2 As CheckBox
+    Friend WithEvents chk_dep1 As CheckBox
+    Friend WithEvents Label33 As Label
+    Friend WithEvents Label36 As Label
+    Friend WithEvents Label35 As Label
+    Friend WithEvents btn_depkaydet As Button
+    Friend WithEvents txt_dep8 As TextBox
+    Friend WithEvents cmb_dep8 As ComboBox
+    Friend WithEvents txt_dep7 As TextBox
+    Friend WithEvents cmb_dep7 As ComboBox
+    Friend WithEvents txt_dep6 As TextBox
+    Friend WithEvents cmb_dep6 As ComboBox
+    Friend WithEvents txt_dep5 As TextBox
+    Friend WithEvents cmb_dep5 As ComboBox
+    Friend WithEvents txt_dep4 As TextBox
+    Friend WithEvents cmb_dep4 As ComboBox
+    Friend WithEvents txt_dep3 As TextBox
+    Friend WithEvents cmb_dep3 As ComboBox
+    Friend WithEvents txt_dep2 As TextBox
+    Friend WithEvents cmb_dep2 As ComboBox
+    Friend WithEvents cmb_dep1 As ComboBox
+    Friend WithEvents txt_dep1 As TextBox
+    Friend WithEvents TabPage6 As TabPage
+    Friend WithEvents Button46 As Button
+    Friend WithEvents Button56 As Button
+    Friend WithEvents Button45 As Button
+    Friend WithEvents Button44 As Button
+    Friend WithEvents Label41 As Label
+End Class
