@@ -135,7 +135,7 @@ Partial Public Class AmountForm
 
     Private Sub OnSendTextClick(ByVal sender As Object, ByVal e As EventArgs)
         Application.DoEvents()
-        Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString387() & Me.TextBox3.Text & ResourceStrings.GetString360() & Me.CashierPasswordTextBox.Text & ResourceStrings.GetString362())
+        Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString387() & Me.CashierCodeComboBox.Text & ResourceStrings.GetString360() & Me.CashierPasswordTextBox.Text & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 

@@ -2,13 +2,13 @@ Partial Class AmountForm
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents MealVoucherCombo As ComboBox
-    Friend WithEvents Label7 As Label
+    Friend WithEvents ExtraLabel1 As Label
     Friend WithEvents BankTransferCombo As ComboBox
     Friend WithEvents Button26 As Button
     Friend WithEvents Button8 As Button
     Friend WithEvents Label6 As Label
     Friend WithEvents Button30 As Button
-    Friend WithEvents Button29 As Button
+    Friend WithEvents ExtraButton2 As Button
     Friend WithEvents Button28 As Button
     Friend WithEvents Button32 As Button
     Friend WithEvents Button33 As Button
@@ -28,7 +28,7 @@ Partial Class AmountForm
     Friend WithEvents Label2 As Label
     Friend WithEvents Button34 As Button
     Friend WithEvents Button36 As Button
-    Friend WithEvents txt_tutarindirim2 As TextBox
+    Friend WithEvents ExtraTextBox1 As TextBox
     Friend WithEvents Button35 As Button
     Friend WithEvents TabPage5 As TabPage
     Friend WithEvents Button59 As Button

@@ -149,7 +149,7 @@ Partial Public Class AmountForm
     End Sub
 
     Private Sub SendCustomerDetails(sender As Object, e As System.EventArgs)
-        sonuc = HandleCommand(ResourceStrings.GetString424() & TitleTextBox1.Text & ResourceStrings.GetString360() & TitleTextBox2.Text & ResourceStrings.GetString360() & TitleTextBox3.Text & ResourceStrings.GetString360() & TitleTextBox4.Text & ResourceStrings.GetString360() & TitleTextBox5.Text & ResourceStrings.GetString360() & TaxOfficeTextBox.Text & ResourceStrings.GetString360() & TaxNumberTextBox.Text & ResourceStrings.GetString360() & MersisTextBox.Text & ResourceStrings.GetString360() & RegistryNumberTextBox.Text & ResourceStrings.GetString360() & AddressTextBox.Text & ResourceStrings.GetString362())
+        sonuc = HandleCommand(ResourceStrings.GetString424() & TitleTextBox1.Text & ResourceStrings.GetString360() & TitleTextBox2.Text & ResourceStrings.GetString360() & TitleTextBox3.Text & ResourceStrings.GetString360() & TitleTextBox4.Text & ResourceStrings.GetString360() & TitleTextBox5.Text & ResourceStrings.GetString360() & TaxOfficeTextBox.Text & ResourceStrings.GetString360() & TaxNumberTextBox.Text & ResourceStrings.GetString360() & MersisTextBox.Text & ResourceStrings.GetString360() & RegistryNumberTextBox.Text & ResourceStrings.GetString360() & ExtraTextBox2.Text & ResourceStrings.GetString362())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 

@@ -1,7 +1,7 @@
 Partial Class AmountForm
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents Button16 As Button
+    Friend WithEvents ExtraButton3 As Button
     Friend WithEvents TextBox7 As TextBox
     Friend WithEvents Button19 As Button
     Friend WithEvents TextBox8 As TextBox
@@ -18,7 +18,7 @@ Partial Class AmountForm
     Friend WithEvents Label11 As Label
     Friend WithEvents Button60 As Button
     Friend WithEvents Label18 As Label
-    Friend WithEvents Label19 As Label
+    Friend WithEvents ExtraLabel2 As Label
     Friend WithEvents Button65 As Button
     Friend WithEvents TabPage3 As TabPage
     Friend WithEvents Button57 As Button
@@ -30,7 +30,7 @@ Partial Class AmountForm
     Friend WithEvents RegistryNumberTextBox As TextBox
     Friend WithEvents Label31 As Label
     Friend WithEvents Button38 As Button
-    Friend WithEvents txt_web As TextBox
+    Friend WithEvents ExtraTextBox2 As TextBox
     Friend WithEvents Label30 As Label
     Friend WithEvents TaxNumberTextBox As TextBox
     Friend WithEvents Label29 As Label
@@ -42,7 +42,7 @@ Partial Class AmountForm
     Friend WithEvents Label26 As Label
     Friend WithEvents TitleTextBox3 As TextBox
     Friend WithEvents Label24 As Label
-    Friend WithEvents txt_baslik2 As TextBox
+    Friend WithEvents TitleTextBox2 As TextBox
     Friend WithEvents TitleTextBox1 As TextBox
     Friend WithEvents Label16 As Label
     Friend WithEvents Label14 As Label

@@ -223,7 +223,7 @@ Partial Class AmountForm
             TaxNumberTextBox.Text = Launcher.sonuc.Split({ResourceStrings.GetString401()}, StringSplitOptions.None)(6)
             MersisTextBox.Text = Launcher.sonuc.Split({ResourceStrings.GetString401()}, StringSplitOptions.None)(7)
             RegistryNumberTextBox.Text = Launcher.sonuc.Split({ResourceStrings.GetString401()}, StringSplitOptions.None)(8)
-            ExtraInfoTextBox.Text = Launcher.sonuc.Split({ResourceStrings.GetString401()}, StringSplitOptions.None)(9)
+            ExtraTextBox2.Text = Launcher.sonuc.Split({ResourceStrings.GetString401()}, StringSplitOptions.None)(9)
         Catch ex As Exception
 
         End Try

@@ -4,46 +4,46 @@ Partial Class AmountForm
     Friend WithEvents txt_fislimit As TextBox
     Friend WithEvents TabPage4 As TabPage
     Friend WithEvents Button61 As Button
-    Friend WithEvents chk_dep12 As CheckBox
-    Friend WithEvents txt_dep12 As TextBox
-    Friend WithEvents cmb_dep12 As ComboBox
-    Friend WithEvents chk_dep11 As CheckBox
-    Friend WithEvents txt_dep11 As TextBox
-    Friend WithEvents cmb_dep11 As ComboBox
-    Friend WithEvents chk_dep10 As CheckBox
-    Friend WithEvents txt_dep10 As TextBox
-    Friend WithEvents cmb_dep10 As ComboBox
-    Friend WithEvents chk_dep9 As CheckBox
-    Friend WithEvents txt_dep9 As TextBox
-    Friend WithEvents cmb_dep9 As ComboBox
-    Friend WithEvents chk_dep8 As CheckBox
-    Friend WithEvents chk_dep7 As CheckBox
-    Friend WithEvents chk_dep6 As CheckBox
-    Friend WithEvents chk_dep5 As CheckBox
-    Friend WithEvents chk_dep4 As CheckBox
-    Friend WithEvents chk_dep3 As CheckBox
-    Friend WithEvents chk_dep2 As CheckBox
-    Friend WithEvents chk_dep1 As CheckBox
+    Friend WithEvents Dep12CheckBox As CheckBox
+    Friend WithEvents Dep12TextBox As TextBox
+    Friend WithEvents Dep12ComboBox As ComboBox
+    Friend WithEvents Dep11CheckBox As CheckBox
+    Friend WithEvents Dep11TextBox As TextBox
+    Friend WithEvents Dep11ComboBox As ComboBox
+    Friend WithEvents Dep10CheckBox As CheckBox
+    Friend WithEvents Dep10TextBox As TextBox
+    Friend WithEvents Dep10ComboBox As ComboBox
+    Friend WithEvents Dep9CheckBox As CheckBox
+    Friend WithEvents Dep9TextBox As TextBox
+    Friend WithEvents Dep9ComboBox As ComboBox
+    Friend WithEvents Dep8CheckBox As CheckBox
+    Friend WithEvents Dep7CheckBox As CheckBox
+    Friend WithEvents Dep6CheckBox As CheckBox
+    Friend WithEvents Dep5CheckBox As CheckBox
+    Friend WithEvents Dep4CheckBox As CheckBox
+    Friend WithEvents Dep3CheckBox As CheckBox
+    Friend WithEvents Dep2CheckBox As CheckBox
+    Friend WithEvents Dep1CheckBox As CheckBox
     Friend WithEvents Label33 As Label
     Friend WithEvents Label36 As Label
     Friend WithEvents Label35 As Label
-    Friend WithEvents btn_depkaydet As Button
-    Friend WithEvents txt_dep8 As TextBox
-    Friend WithEvents cmb_dep8 As ComboBox
-    Friend WithEvents txt_dep7 As TextBox
-    Friend WithEvents cmb_dep7 As ComboBox
-    Friend WithEvents txt_dep6 As TextBox
-    Friend WithEvents cmb_dep6 As ComboBox
-    Friend WithEvents txt_dep5 As TextBox
-    Friend WithEvents cmb_dep5 As ComboBox
-    Friend WithEvents txt_dep4 As TextBox
-    Friend WithEvents cmb_dep4 As ComboBox
-    Friend WithEvents txt_dep3 As TextBox
-    Friend WithEvents cmb_dep3 As ComboBox
-    Friend WithEvents txt_dep2 As TextBox
-    Friend WithEvents cmb_dep2 As ComboBox
-    Friend WithEvents cmb_dep1 As ComboBox
-    Friend WithEvents txt_dep1 As TextBox
+    Friend WithEvents DepSaveButton As Button
+    Friend WithEvents Dep8TextBox As TextBox
+    Friend WithEvents Dep8ComboBox As ComboBox
+    Friend WithEvents Dep7TextBox As TextBox
+    Friend WithEvents Dep7ComboBox As ComboBox
+    Friend WithEvents Dep6TextBox As TextBox
+    Friend WithEvents Dep6ComboBox As ComboBox
+    Friend WithEvents Dep5TextBox As TextBox
+    Friend WithEvents Dep5ComboBox As ComboBox
+    Friend WithEvents Dep4TextBox As TextBox
+    Friend WithEvents Dep4ComboBox As ComboBox
+    Friend WithEvents Dep3TextBox As TextBox
+    Friend WithEvents Dep3ComboBox As ComboBox
+    Friend WithEvents Dep2TextBox As TextBox
+    Friend WithEvents Dep2ComboBox As ComboBox
+    Friend WithEvents Dep1ComboBox As ComboBox
+    Friend WithEvents Dep1TextBox As TextBox
     Friend WithEvents TabPage6 As TabPage
     Friend WithEvents Button46 As Button
     Friend WithEvents Button56 As Button
