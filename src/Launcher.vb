@@ -33,20 +33,20 @@ Public Module Launcher
 #End Region
 
     <STAThread>
-    Sub Start(args() As String)
+    Sub Main(args() As String)
         Application.EnableVisualStyles()
         Try
             ' With no arguments, args(0) throws and the Catch opens MainForm. An exception
             ' escaping either form's message loop is caught the same way and also ends in
             ' MainForm. An unmatched first argument opens no form at all.
             If args(0) = ResourceStrings.GetString459() Then
-                Application.Run(My.Forms.TrainingForm)
+                Application.Run(My.Forms.AmountForm)
             ElseIf args(0) = ResourceStrings.GetString460() Then
-                Application.Run(My.Forms.MainForm)
+                Application.Run(My.Forms.AmountForm)
                 calismamodu = False
             End If
         Catch ex As Exception
-            Application.Run(My.Forms.MainForm)
+            Application.Run(My.Forms.AmountForm)
         End Try
     End Sub
 
@@ -82,7 +82,7 @@ Public Module Launcher
     ''' directly before the worker thread starts.
     ''' </summary>
     Public Sub UpdateStatusAndLog(message As String) ' thread kullanarak yapma sebebi main formun donmaması.
-        My.Forms.MainForm.StatusLabel.Text = message
+        My.Forms.AmountForm.ResultLabel.Text = message
         Dim thd As New Thread(Sub()
                                   ' The replacement applies only to the file and console output.
                                   ' The status label already shows the original text.
@@ -334,7 +334,7 @@ FERIS:
                     cevap = CashRegister.GetVersion()
 
                 Case ResourceStrings.GetString469()
-                    cevap = CashRegister.Unimplemented()
+                    cevap = CashRegister.PrintLine()
 
                 Case ResourceStrings.GetString470()
                     cevap = CashRegister.PrintText(nameoffunction(0))
@@ -400,10 +400,10 @@ FERIS:
                     cevap = CashRegister.NotAvailable(nameoffunction(0), ResourceStrings.GetString4(), Replace(nameoffunction(2), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(3), Replace(nameoffunction(4), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(5), nameoffunction(6))
 
                 Case ResourceStrings.GetString489()
-                    cevap = CashRegister.ExtraCommand()
+                    cevap = CashRegister.FlushSaleItems()
 
                 Case ResourceStrings.GetString490()
-                    cevap = CashRegister.ExtraCommand2()
+                    cevap = CashRegister.CloseSale()
 
                 Case ResourceStrings.GetString491()
                     cevap = CashRegister.CancelSale()
@@ -412,7 +412,7 @@ FERIS:
                     cevap = CashRegister.GetBalance()
 
                 Case ResourceStrings.GetString493()
-                    cevap = CashRegister.ExtraCommand3()
+                    cevap = CashRegister.GetRemainingAmount()
 
                 Case ResourceStrings.GetString494()
                     cevap = CashRegister.DeleteSaleItem(nameoffunction(0))
@@ -430,7 +430,7 @@ FERIS:
                     cevap = CashRegister.NotAvailable(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()))
 
                 Case ResourceStrings.GetString499()
-                    cevap = CashRegister.ExtraCommand3(nameoffunction(0))
+                    cevap = CashRegister.GetErrorText(nameoffunction(0))
 
                 Case ResourceStrings.GetString500()
                     cevap = CashRegister.AddSaleItemSimple(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
@@ -450,13 +450,13 @@ FERIS:
                     cevap = CashRegister.NotAvailable3(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
 
                 Case ResourceStrings.GetString505()
-                    cevap = CashRegister.ExtraCommand(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
+                    cevap = CashRegister.NotAvailable10(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
 
                 Case ResourceStrings.GetString506()
                     cevap = CashRegister.NotAvailable2(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
 
                 Case ResourceStrings.GetString507()
-                    cevap = CashRegister.ExtraCommand3(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
+                    cevap = CashRegister.NotAvailable9(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
 
                 Case ResourceStrings.GetString508()
                     cevap = CashRegister.NotAvailable6(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
@@ -471,7 +471,7 @@ FERIS:
                     cevap = CashRegister.NotAvailable7(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
 
                 Case ResourceStrings.GetString512()
-                    cevap = CashRegister.ExtraCommand2(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
+                    cevap = CashRegister.NotAvailable8(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
 
                 Case ResourceStrings.GetString513()
                     cevap = CashRegister.XReport()
@@ -501,7 +501,7 @@ FERIS:
                     cevap = CashRegister.NotAvailable(nameoffunction(0), nameoffunction(1), nameoffunction(2))
 
                 Case ResourceStrings.GetString522()
-                    cevap = CashRegister.ExtraCommand2(nameoffunction(0))
+                    cevap = CashRegister.PrintReportLine(nameoffunction(0))
 
                 Case ResourceStrings.GetString523()
                     cevap = CashRegister.NotAvailable(nameoffunction(0), nameoffunction(1), nameoffunction(2), nameoffunction(3))
@@ -515,10 +515,10 @@ FERIS:
                     cevap = CashRegister.NotAvailable(nameoffunction(0), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4), nameoffunction(5), nameoffunction(6), nameoffunction(7), nameoffunction(8), nameoffunction(9))
 
                 Case ResourceStrings.GetString526()
-                    cevap = CashRegister.ExtraCommand4()
+                    cevap = CashRegister.GetActiveAcquirers()
 
                 Case ResourceStrings.GetString527()
-                    cevap = CashRegister.ExtraCommand5()
+                    cevap = CashRegister.GetActivePos()
 
                 Case ResourceStrings.GetString528()
                     cevap = CashRegister.NotAvailable4()
@@ -624,7 +624,7 @@ FERIS:
     End Enum
 
     Public Structure DiscountInfo
-        Public [Type] As Object
+        Public tip As Object
         Public tutar As Double
     End Structure
 
