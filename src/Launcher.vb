@@ -171,7 +171,7 @@ Public Module Launcher
         Next
         bytes = BitConverter.GetBytes(sonuc)
         Array.Reverse(bytes)
-        Return 0
+        Return sonuc
     End Function
 
     Public Function ChecksumByte(data() As Byte, length As Integer, offset As Byte) As Byte
@@ -280,9 +280,9 @@ Public Module Launcher
         ElseIf Not Integer.TryParse(portText, deger) Then
             sonuc = False
         ElseIf port < 1024 OrElse port > 65335 Then
-            sonuc = True
-        Else
             sonuc = False
+        Else
+            sonuc = True
         End If
         Return sonuc
     End Function
