@@ -11,7 +11,7 @@ Partial Public Class AmountForm
     Friend WithEvents EurAmountBox As TextBox
     Friend WithEvents UsdAmountBox As TextBox
 
-    Private Sub OnClearAmountClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnClearAmountClick(ByVal sender As Object, ByVal e As EventArgs) Handles ActionButton2.Click
         ' The cleared field gets a chance to repaint before the command runs, because the call
         ' holds the UI thread until its reply comes back.
         Me.PaymentAmountTextBox.Text = 0
@@ -22,19 +22,19 @@ Partial Public Class AmountForm
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnSaleReceiptClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnSaleReceiptClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button9.Click
         ' Field separator occurrences in the amount are replaced so the amount stays a single
         ' field. The message boxes are sent as typed.
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString359() & Replace(Me.PaymentAmountTextBox.Text, ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString360() & Launcher.anlikdoviz & ResourceStrings.GetString360() & Me.OkcMessage1Box.Text & ResourceStrings.GetString360() & Me.OkcMessage2Box.Text & ResourceStrings.GetString360() & Me.OkcMessage3Box.Text & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnPingTerminalClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnPingTerminalClick(ByVal sender As Object, ByVal e As EventArgs) Handles ActionButton17.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString363())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnPaymentWithDateClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnPaymentWithDateClick(ByVal sender As Object, ByVal e As EventArgs) Handles ExtraButton1.Click
         Me.PaymentAmountTextBox.Text = 0
         Application.DoEvents()
         ' Always sends today's local date with the time dropped, not a date chosen by the user.
@@ -42,21 +42,21 @@ Partial Public Class AmountForm
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnRefundWithDateClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnRefundWithDateClick(ByVal sender As Object, ByVal e As EventArgs) Handles ActionButton14.Click
         Me.PaymentAmountTextBox.Text = 0
         Application.DoEvents()
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString366() & Me.TcvdNumberTextBox.Text & ResourceStrings.GetString360() & Me.SerialTextBox.Text & ResourceStrings.GetString360() & Me.SequenceTextBox.Text & ResourceStrings.GetString360() & Now.Date.ToString(ResourceStrings.GetString365()) & ResourceStrings.GetString360() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnVoidWithDateClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnVoidWithDateClick(ByVal sender As Object, ByVal e As EventArgs) Handles ActionButton15.Click
         Me.PaymentAmountTextBox.Text = 0
         Application.DoEvents()
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString367() & Me.TcvdNumberTextBox.Text & ResourceStrings.GetString360() & Me.SerialTextBox.Text & ResourceStrings.GetString360() & Me.SequenceTextBox.Text & ResourceStrings.GetString360() & Now.Date.ToString(ResourceStrings.GetString365()) & ResourceStrings.GetString360() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnCheckStatusClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnCheckStatusClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button4.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString368())
         ' A reply equal to GetString57 counts as success and is not logged. Any reply, success or
         ' not, is written into the amount field.
@@ -66,19 +66,19 @@ Partial Public Class AmountForm
         Me.PaymentAmountTextBox.Text = Launcher.sonuc
     End Sub
 
-    Private Sub OnSaleWithCurrencyClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnSaleWithCurrencyClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button37.Click
         ' If no bank transfer entry is selected, SelectedValue is Nothing and this field goes out
         ' empty.
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString370() & Replace(Me.PaymentAmountTextBox.Text, ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString371() & Me.BankTransferCombo.SelectedValue & ResourceStrings.GetString360() & Launcher.anlikdoviz & ResourceStrings.GetString360() & Me.OkcMessage1Box.Text & ResourceStrings.GetString360() & Me.OkcMessage2Box.Text & ResourceStrings.GetString360() & Me.OkcMessage3Box.Text & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnForeignSaleClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnForeignSaleClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button10.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString372() & Replace(Me.PaymentAmountTextBox.Text, ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString360() & Me.MealVoucherCombo.SelectedValue & ResourceStrings.GetString360() & Launcher.anlikdoviz & ResourceStrings.GetString360() & Me.OkcMessage1Box.Text & ResourceStrings.GetString360() & Me.OkcMessage2Box.Text & ResourceStrings.GetString360() & Me.OkcMessage3Box.Text & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnDiscountApplyClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnDiscountApplyClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button3.Click
         ' FormatNumber requires numeric text and throws on anything else. It fixes two decimals,
         ' so 7.5 becomes "7.50" in a culture that uses '.' as the decimal mark. The separator
         ' replacement runs after formatting.
@@ -86,12 +86,12 @@ Partial Public Class AmountForm
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnDiscountRefundClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnDiscountRefundClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button20.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString374() & Replace(FormatNumber(Me.DepartmentAmountTextBox.Text, 2), ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString371() & Launcher.indirim.tip & ResourceStrings.GetString360() & Launcher.indirim.tutar & ResourceStrings.GetString360() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnConnectTerminalClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnConnectTerminalClick(ByVal sender As Object, ByVal e As EventArgs) Handles ActionButton54.Click
         ' The connection type is picked by a substring match on the port text. Any other text
         ' selects the second type.
         If (Me.PortComboBox.Text.Contains(ResourceStrings.GetString375()) OrElse Me.PortComboBox.Text.Contains(ResourceStrings.GetString376())) OrElse Me.PortComboBox.Text.Contains(ResourceStrings.GetString377()) Then
@@ -116,36 +116,36 @@ Partial Public Class AmountForm
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString382())
     End Sub
 
-    Private Sub OnDiscountVariantClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnDiscountVariantClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button28.Click
         ' Unlike the other discount handlers, this one joins the amount and the discount type with
         ' GetString384 instead of GetString371.
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString383() & Replace(FormatNumber(Me.DepartmentAmountTextBox.Text, 2), ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString384() & Launcher.indirim.tip & ResourceStrings.GetString360() & Launcher.indirim.tutar & ResourceStrings.GetString360() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnDiscountCancelClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnDiscountCancelClick(ByVal sender As Object, ByVal e As EventArgs) Handles ExtraButton2.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString385() & Replace(FormatNumber(Me.DepartmentAmountTextBox.Text, 2), ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString371() & Launcher.indirim.tip & ResourceStrings.GetString360() & Launcher.indirim.tutar & ResourceStrings.GetString360() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnDiscountAdvanceClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnDiscountAdvanceClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button30.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString386() & Replace(FormatNumber(Me.DepartmentAmountTextBox.Text, 2), ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString371() & Launcher.indirim.tip & ResourceStrings.GetString360() & Launcher.indirim.tutar & ResourceStrings.GetString360() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnSendTextClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnSendTextClick(ByVal sender As Object, ByVal e As EventArgs) Handles ActionButton1.Click
         Application.DoEvents()
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString387() & Me.CashierCodeComboBox.Text & ResourceStrings.GetString360() & Me.CashierPasswordTextBox.Text & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnGetVersionClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnGetVersionClick(ByVal sender As Object, ByVal e As EventArgs) Handles ActionButton11.Click
         Application.DoEvents()
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString388())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnCheckAmountClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnCheckAmountClick(ByVal sender As Object, ByVal e As EventArgs) Handles ActionButton25.Click
         ' Val reads only the leading number and always uses '.' as the decimal mark. Empty text,
         ' "abc" and "0,5" all give 0 and are rejected here. "12abc" gives 12 and passes, and its
         ' raw text is then sent unchanged.
@@ -161,29 +161,29 @@ Partial Public Class AmountForm
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnPrintTextClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnPrintTextClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button18.Click
         ' This command ends with GetString392 instead of the GetString362 terminator that most
         ' other commands use.
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString391() & Me.TextBox2.Text & ResourceStrings.GetString392())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnPrintReplacedTextClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnPrintReplacedTextClick(ByVal sender As Object, ByVal e As EventArgs) Handles ExtraButton3.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString393() & Replace(Me.TextBox2.Text, ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString392())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnPrintLineClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnPrintLineClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button19.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString394() & Me.TextBox7.Text & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnPrintReplacedLineClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnPrintReplacedLineClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button23.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString395() & Replace(Me.TextBox7.Text, ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnPrintStatusClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnPrintStatusClick(ByVal sender As Object, ByVal e As EventArgs) Handles ActionButton21.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString396())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub

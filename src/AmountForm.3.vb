@@ -1,59 +1,59 @@
 Partial Public Class AmountForm
     Inherits System.Windows.Forms.Form
 
-    Private Sub SendFullReport(sender As Object, e As System.EventArgs)
+    Private Sub SendFullReport(sender As Object, e As System.EventArgs) Handles Button7.Click
         ' Separators in the amount text are swapped for their substitute so the amount stays one
         ' argument. The message boxes are sent as typed.
         sonuc = HandleCommand(ResourceStrings.GetString402() & PaymentComboBox.Text & ResourceStrings.GetString403() & Replace(PaymentAmountTextBox.Text, ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString360() & anlikdoviz & ResourceStrings.GetString360() & OkcMessage1Box.Text & ResourceStrings.GetString360() & OkcMessage2Box.Text & ResourceStrings.GetString360() & OkcMessage3Box.Text & ResourceStrings.GetString362())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 
-    Private Sub UpdateInstallmentLimits(sender As Object, e As System.EventArgs)
+    Private Sub UpdateInstallmentLimits(sender As Object, e As System.EventArgs) Handles Button8.Click
         sonuc = HandleCommand(ResourceStrings.GetString404())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 
-    Private Sub SendTotals(sender As Object, e As System.EventArgs)
+    Private Sub SendTotals(sender As Object, e As System.EventArgs) Handles Button36.Click
         sonuc = HandleCommand(ResourceStrings.GetString405())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 
-    Private Sub SendBankInstallments(sender As Object, e As System.EventArgs)
+    Private Sub SendBankInstallments(sender As Object, e As System.EventArgs) Handles Button22.Click
         ' When nothing is selected, SelectedValue is Nothing and becomes an empty field in the
         ' command.
         sonuc = HandleCommand(ResourceStrings.GetString406() & BankComboBox.SelectedValue & ResourceStrings.GetString362())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 
-    Private Sub SendDateRange(sender As Object, e As System.EventArgs)
+    Private Sub SendDateRange(sender As Object, e As System.EventArgs) Handles Button24.Click
         ' The dates are joined with VB's default Date-to-String conversion, so their text follows
         ' the current culture. SendDailyDetail formats its date explicitly instead.
         sonuc = HandleCommand(ResourceStrings.GetString407() & DateTimePicker1.Value & ResourceStrings.GetString360() & DateTimePicker2.Value & ResourceStrings.GetString360() & TextBox6.Text & ResourceStrings.GetString362())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 
-    Private Sub SendNamedRange(sender As Object, e As System.EventArgs)
+    Private Sub SendNamedRange(sender As Object, e As System.EventArgs) Handles Button60.Click
         sonuc = HandleCommand(ResourceStrings.GetString408() & TextBox2.Text & ResourceStrings.GetString360() & TextBox1.Text & ResourceStrings.GetString409() & TextBox6.Text & ResourceStrings.GetString362())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 
-    Private Sub SendPeriod(sender As Object, e As System.EventArgs)
+    Private Sub SendPeriod(sender As Object, e As System.EventArgs) Handles Button65.Click
         sonuc = HandleCommand(ResourceStrings.GetString410() & DateTimePicker1.Value & ResourceStrings.GetString360() & DateTimePicker2.Value & ResourceStrings.GetString362())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 
-    Private Sub SendTextRange(sender As Object, e As System.EventArgs)
+    Private Sub SendTextRange(sender As Object, e As System.EventArgs) Handles Button31.Click
         sonuc = HandleCommand(ResourceStrings.GetString411() & TextBox2.Text & ResourceStrings.GetString360() & TextBox1.Text & ResourceStrings.GetString362())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 
-    Private Sub SendWithHeader(sender As Object, e As System.EventArgs)
+    Private Sub SendWithHeader(sender As Object, e As System.EventArgs) Handles ActionButton5.Click
         UpdateStatusAndLog(Name & ResourceStrings.GetString412())
         sonuc = HandleCommand(ResourceStrings.GetString413() & OkcSerialTextBox.Text & ResourceStrings.GetString362())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 
-    Private Sub SendDailyTotal(sender As Object, e As System.EventArgs)
+    Private Sub SendDailyTotal(sender As Object, e As System.EventArgs) Handles Button6.Click
         sonuc = HandleCommand(ResourceStrings.GetString414())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
@@ -100,31 +100,31 @@ Partial Public Class AmountForm
         lookup = Nothing
     End Sub
 
-    Private Sub SendBalance(sender As Object, e As System.EventArgs)
+    Private Sub SendBalance(sender As Object, e As System.EventArgs) Handles Button26.Click
         sonuc = HandleCommand(ResourceStrings.GetString415())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 
-    Private Sub ResetSale(sender As Object, e As System.EventArgs)
+    Private Sub ResetSale(sender As Object, e As System.EventArgs) Handles Button32.Click
         sonuc = HandleCommand(ResourceStrings.GetString416())
         PaymentAmountTextBox.Text = 0
         tutar = 0
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 
-    Private Sub SendInputAmount(sender As Object, e As System.EventArgs)
+    Private Sub SendInputAmount(sender As Object, e As System.EventArgs) Handles Button33.Click
         ' InputBox returns an empty string when cancelled, so the command is still sent, with an
         ' empty amount.
         sonuc = HandleCommand(ResourceStrings.GetString417() & InputBox(ResourceStrings.GetString418(), ResourceStrings.GetString419(), 0) & ResourceStrings.GetString362())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 
-    Private Sub SendStatus(sender As Object, e As System.EventArgs)
+    Private Sub SendStatus(sender As Object, e As System.EventArgs) Handles Button27.Click
         sonuc = HandleCommand(ResourceStrings.GetString420())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 
-    Private Sub SendDailyDetail(sender As Object, e As System.EventArgs)
+    Private Sub SendDailyDetail(sender As Object, e As System.EventArgs) Handles ActionButton68.Click
         InfoLabel13.Text = ResourceStrings.GetString80()
         ' HandleCommand returns the reply on the UI thread, so the label is repainted here before
         ' the call holds the form.
@@ -133,7 +133,7 @@ Partial Public Class AmountForm
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 
-    Private Sub ResetAndSendDaily(sender As Object, e As System.EventArgs)
+    Private Sub ResetAndSendDaily(sender As Object, e As System.EventArgs) Handles ActionButton13.Click
         ' The amount is cleared before the command is sent. ResetSale clears it after its command,
         ' whatever the reply.
         PaymentAmountTextBox.Text = 0
@@ -144,16 +144,16 @@ Partial Public Class AmountForm
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 
-    Private Sub UpdateBasketFlag(sender As Object, e As System.EventArgs)
+    Private Sub UpdateBasketFlag(sender As Object, e As System.EventArgs) Handles BasketSaleCheckBox.CheckedChanged
         sepetsatis = (BasketSaleCheckBox.Checked)
     End Sub
 
-    Private Sub SendCustomerDetails(sender As Object, e As System.EventArgs)
+    Private Sub SendCustomerDetails(sender As Object, e As System.EventArgs) Handles Button38.Click
         sonuc = HandleCommand(ResourceStrings.GetString424() & TitleTextBox1.Text & ResourceStrings.GetString360() & TitleTextBox2.Text & ResourceStrings.GetString360() & TitleTextBox3.Text & ResourceStrings.GetString360() & TitleTextBox4.Text & ResourceStrings.GetString360() & TitleTextBox5.Text & ResourceStrings.GetString360() & TaxOfficeTextBox.Text & ResourceStrings.GetString360() & TaxNumberTextBox.Text & ResourceStrings.GetString360() & MersisTextBox.Text & ResourceStrings.GetString360() & RegistryNumberTextBox.Text & ResourceStrings.GetString360() & ExtraTextBox2.Text & ResourceStrings.GetString362())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 
-    Private Sub SaveTaxSettings(sender As Object, e As System.EventArgs)
+    Private Sub SaveTaxSettings(sender As Object, e As System.EventArgs) Handles DepSaveButton.Click
         Try
             ' SelectedIndex is -1 when no rate is chosen, and that -1 is stored as is.
             deps(0).kdvid = Dep1ComboBox.SelectedIndex

@@ -151,23 +151,23 @@ Partial Class AmountForm
     ''' InvalidCastException. The reply overwrites the shared Launcher.sonuc, as every handler here
     ''' does.
     ''' </summary>
-    Private Sub ConvertAmountToFirstCurrency(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ConvertAmountToFirstCurrency(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton39.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString431() & Replace(FormatNumber(DepartmentAmountTextBox.Text, 2), ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString371() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
 
     End Sub
 
-    Private Sub ConvertAmountToSecondCurrency(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ConvertAmountToSecondCurrency(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton40.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString432() & Replace(FormatNumber(DepartmentAmountTextBox.Text, 2), ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString371() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub ConvertAmountToThirdCurrency(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ConvertAmountToThirdCurrency(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton41.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString433() & Replace(FormatNumber(DepartmentAmountTextBox.Text, 2), ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString371() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub ConvertAmountToFourthCurrency(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ConvertAmountToFourthCurrency(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton42.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString434() & Replace(FormatNumber(DepartmentAmountTextBox.Text, 2), ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString371() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
@@ -175,7 +175,7 @@ Partial Class AmountForm
     ''' <summary>
     ''' Sends exactly the same command as ConvertAmountToFourthCurrency.
     ''' </summary>
-    Private Sub RepeatFourthCurrencyConversion(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RepeatFourthCurrencyConversion(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton43.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString434() & Replace(FormatNumber(DepartmentAmountTextBox.Text, 2), ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString371() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
@@ -184,7 +184,7 @@ Partial Class AmountForm
     ''' The three amounts go out unformatted. The character used to join them is first replaced
     ''' inside each amount, so a typed value cannot add a fourth field.
     ''' </summary>
-    Private Sub BuildSummaryText(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BuildSummaryText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button44.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString435() & Replace(UsdAmountBox.Text, ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString360() & Replace(EurAmountBox.Text, ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString360() & Replace(GbpAmountBox.Text, ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
@@ -192,7 +192,7 @@ Partial Class AmountForm
     ''' <summary>
     ''' PaymentAmountTextBox text is sent without formatting or substitution.
     ''' </summary>
-    Private Sub BuildNoteReport(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BuildNoteReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button35.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString436() & PaymentAmountTextBox.Text & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
@@ -201,7 +201,7 @@ Partial Class AmountForm
     ''' LoadRecords runs first and is not guarded. If it throws, the lookups, receipt limit and
     ''' header fields below are not loaded.
     ''' </summary>
-    Private Sub OnFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadRecords()
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString437())
         BindLookup(ResourceStrings.GetString438(), BankComboBox, BankTransferCombo)
@@ -232,28 +232,28 @@ Partial Class AmountForm
     ''' <summary>
     ''' Sends the same command as RebuildCombinedReport.
     ''' </summary>
-    Private Sub BuildCombinedReport(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BuildCombinedReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button58.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString444() & TextBox8.Text & ResourceStrings.GetString360() & TextBox2.Text & ResourceStrings.GetString360() & TextBox6.Text & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
 
     End Sub
 
-    Private Sub ReportStatus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReportStatus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button59.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString445())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub ReportAlternateStatus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReportAlternateStatus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button49.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString446())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub RebuildCombinedReport(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RebuildCombinedReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button51.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString444() & TextBox8.Text & ResourceStrings.GetString360() & TextBox2.Text & ResourceStrings.GetString360() & TextBox6.Text & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub ReportCustomNote(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReportCustomNote(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button34.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString447() & PaymentAmountTextBox.Text & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
@@ -262,7 +262,7 @@ Partial Class AmountForm
     ''' The opening command must reply with exactly the expected value before anything else is sent.
     ''' Then commands 1 to 60 go out one at a time with the index appended.
     ''' </summary>
-    Private Sub RunBatchCommands(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RunBatchCommands(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton47.Click
         Dim donen As String
         donen = Launcher.HandleCommand(ResourceStrings.GetString357())
         If donen = ResourceStrings.GetString57() Then
@@ -284,13 +284,13 @@ Partial Class AmountForm
         End If
     End Sub
 
-    Private Sub ReportTextField(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReportTextField(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button55.Click
         ' The whole text box content is sent as the command string.
         Launcher.sonuc = Launcher.HandleCommand(CodeTextBox.Text)
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub LoadFieldsFromSource(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LoadFieldsFromSource(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button56.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString450())
         Dim satirlar() As String = Launcher.sonuc.Split({ResourceStrings.GetString400()}, StringSplitOptions.None)
         UsdAmountBox.Text = satirlar(2).Split({ResourceStrings.GetString401()}, StringSplitOptions.None)(3)
@@ -299,38 +299,38 @@ Partial Class AmountForm
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub ReportOptionOne(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReportOptionOne(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button50.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString451())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub ReportOptionTwo(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReportOptionTwo(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button46.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString452())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub ReportOptionThree(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReportOptionThree(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton53.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString453())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub ReportFormattedAmount(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReportFormattedAmount(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button45.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString454() & OkcMessage1Box.Text & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub ReloadRecords(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReloadRecords(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button61.Click
         LoadRecords()
     End Sub
 
-    Private Sub ReportSelectedItem(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReportSelectedItem(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button57.Click
         ' Unlike the other handlers, the log records the value sent rather than the device reply.
         ' Launcher.sonuc is still updated.
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString455() & ReceiptLimitTextBox.Text & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString456() & ReceiptLimitTextBox.Text)
     End Sub
 
-    Private Sub LaunchExternalTool(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LaunchExternalTool(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton52.Click
         ' With Wait set to True, Shell is asked to wait on the started program. The returned
         ' process ID is not kept.
         Shell(ResourceStrings.GetString457(), AppWinStyle.NormalFocus, True, 0)
