@@ -321,8 +321,8 @@ Public Module InposExt
     ''' Fills ids with the register's acquirers, as many as fit, and count with how many it filled.
     ''' </summary>
     Public Function ActiveAcquirers(timeout As Integer, ids() As Integer, ByRef count As Integer) As InposExtError
+        count = If(Connected, Math.Min(Math.Min(count, ids.Length), Acquirers.Count), 0)
         If Not Connected Then Return Answer(InposExtError.NOT_CONNECTED)
-        count = Math.Min(Math.Min(count, ids.Length), Acquirers.Count)
         Acquirers.CopyTo(0, ids, 0, count)
         Return Answer(InposExtError.NONE)
     End Function
