@@ -328,10 +328,12 @@ Public Module InposExt
     End Function
 
     Public Function ErrorDetail() As String
+        If Not Connected Then Return Answer(InposExtError.NOT_CONNECTED).ToString()
         Return lastError.ToString()
     End Function
 
     Public Function Version() As String
+        If Not Connected Then Return Answer(InposExtError.NOT_CONNECTED).ToString()
         Return GetType(InposExt).Assembly.GetName().Version.ToString()
     End Function
 End Module

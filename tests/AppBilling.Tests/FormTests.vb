@@ -186,13 +186,16 @@ Public Class FormTests
     End Sub
 
     <Fact>
-    Public Sub SaleLimitIsReadOnLoadAndWrittenBack()
+    Public Sub LoadReadsTheSaleLimitAndZNumberAndTheLimitIsWrittenBack()
         form.Close()
         Connect()
         InposExt.SaleLimitAmount = 150000
+        InposExt.ZNo = 7
+        Dim logStart = LogLength()
         Dim loaded = App.Billing.My.Forms.AmountForm
         loaded.Show()
         Assert.Equal("1500", loaded.ReceiptLimitTextBox.Text)
+        Assert.True(LoggedSince(logStart, ResourceStrings.GetString536() & "7"))
         loaded.ReceiptLimitTextBox.Text = "2000"
         loaded.MainTabControl.SelectedTab = loaded.TabPage3
         loaded.Button57.PerformClick()
