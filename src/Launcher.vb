@@ -36,9 +36,9 @@ Public Module Launcher
     Sub Main(args() As String)
         Application.EnableVisualStyles()
         Try
-            ' With no arguments, args(0) throws and the Catch opens MainForm. An exception
+            ' With no arguments, args(0) throws and the Catch opens AmountForm. An exception
             ' escaping either form's message loop is caught the same way and also ends in
-            ' MainForm. An unmatched first argument opens no form at all.
+            ' AmountForm. An unmatched first argument opens no form at all.
             If args(0) = ResourceStrings.GetString459() Then
                 Application.Run(My.Forms.AmountForm)
             ElseIf args(0) = ResourceStrings.GetString460() Then
@@ -78,7 +78,7 @@ Public Module Launcher
 #Region "LOG SISTEMI"
 
     ''' <summary>
-    ''' Precondition: call on the thread that owns MainForm, because the status label is set
+    ''' Precondition: call on the thread that owns AmountForm, because the status label is set
     ''' directly before the worker thread starts.
     ''' </summary>
     Public Sub UpdateStatusAndLog(message As String) ' thread kullanarak yapma sebebi main formun donmaması.
