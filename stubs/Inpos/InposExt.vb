@@ -50,7 +50,8 @@ Public Module InposExt
     Public Journal As New List(Of JournalReceipt)
     Public FiscalMemory As New List(Of DayTotals)
     Public Slips As New List(Of String)
-    Public Acquirers As New List(Of Integer)
+    ' The bank applications installed on the register, as its configuration gives them.
+    Public Acquirers As New List(Of Integer) From {1, 2, 3}
     Public SaleLimitAmount As ULong
     Private printQueue As New List(Of String)
     Private stateCallback As EcrStateCallback
@@ -80,10 +81,13 @@ Public Module InposExt
         If stateCallback IsNot Nothing Then stateCallback(State)
     End Sub
 
+    ''' <summary>
+    ''' The current receipt's totals. A cancelled receipt leaves nothing to pay.
+    ''' </summary>
     Private Sub FillTotals(ByRef totals As InposEcrSaleTotals)
         Dim r As JournalReceipt = Current()
         totals = New InposEcrSaleTotals()
-        If r Is Nothing Then Return
+        If r Is Nothing OrElse r.cancelled Then Return
         totals.totalAmount = r.Total()
         totals.cashPaymentAmount = r.cash
         totals.creditCardPaymentAmount = r.card
@@ -230,8 +234,11 @@ Public Module InposExt
         Return Answer(InposExtError.NONE)
     End Function
 
+    ''' <summary>
+    ''' The day's closed receipts of the sale types that are sales.
+    ''' </summary>
     Private Function Day() As DayTotals
-        Dim sold = Journal.Where(Function(r) r.zNo = ZNo AndAlso Not r.open AndAlso Not r.cancelled).ToList()
+        Dim sold = Journal.Where(Function(r) r.zNo = ZNo AndAlso Not r.open AndAlso Not r.cancelled AndAlso {InposSaleType.SALE_TYPE_NORMAL, InposSaleType.SALE_TYPE_INVOICE}.Contains(r.saleType)).ToList()
         Return New DayTotals With {.zNo = ZNo, .[date] = Now, .total = sold.Sum(Function(r) r.Total()), .cash = sold.Sum(Function(r) r.cash), .card = sold.Sum(Function(r) r.card), .receiptCount = sold.Count}
     End Function
 
