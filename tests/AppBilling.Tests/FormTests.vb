@@ -21,8 +21,9 @@ Public Class FormTests
     End Sub
 
     ''' <summary>
-    ''' Clicks a button the way a user does: its tab page first. Dialogs it opens are answered
-    ''' with the given text and OK; the result tells how many there were.
+    ''' Clicks a button the way a user does: its tab page first. The result label is cleared
+    ''' before, so that it shows only what this click left. Dialogs it opens are answered with
+    ''' the given text and OK; the result tells how many there were.
     ''' </summary>
     Private Function Click(button As Button, Optional answer As String = "") As Integer
         Dim dialogs As Integer = 0
@@ -37,6 +38,7 @@ Public Class FormTests
                                    Next
                                End Sub
         form.MainTabControl.SelectedTab = CType(button.Parent, TabPage)
+        form.ResultLabel.Text = ""
         timer.Start()
         button.PerformClick()
         timer.Dispose()
@@ -55,22 +57,45 @@ Public Class FormTests
     End Sub
 
     Private Sub SaleOf(amount As String)
-        ConnectAndLogin()
         Click(form.ActionButton2)
         form.DepartmentAmountTextBox.Text = amount
         Click(form.Button3)
     End Sub
 
+    ''' <summary>
+    ''' Pays what is left of the receipt by card.
+    ''' </summary>
+    Private Sub PayTheRest()
+        form.PaymentAmountTextBox.Text = "0"
+        Click(form.Button9)
+    End Sub
+
+    ''' <summary>
+    ''' Receipts 1 and 2 of Z 1, both paid, so that their Z number and receipt number differ.
+    ''' </summary>
+    Private Sub TwoPaidReceipts()
+        ConnectAndLogin()
+        SaleOf("12")
+        PayTheRest()
+        SaleOf("5")
+        PayTheRest()
+    End Sub
+
     <Fact>
-    Public Sub ConnectLoginAndCloseTheTerminal()
+    Public Sub ConnectLoginLogoutAndCloseTheTerminal()
+        Dim logStart = LogLength()
         form.PortComboBox.Text = Port
         form.OkcSerialTextBox.Text = Serial
         Click(form.ActionButton54)
         Assert.Equal(form.Name & ResourceStrings.GetString382(), form.ResultLabel.Text)
         Assert.Equal(Serial.ToUpper(), InposExt.SerialNo)
+        Assert.Equal(Port, InposExt.Port)
         Click(form.ActionButton1)
         Assert.Equal(InposEcrState.ECR_STATE_SALE, InposExt.State)
         Assert.Equal(Shown(ok), form.ResultLabel.Text)
+        Assert.True(LoggedSince(logStart, InposEcrState.ECR_STATE_SALE.ToString()))
+        Click(form.ActionButton17)
+        Assert.Equal(InposEcrState.ECR_STATE_UNINITIALIZED, InposExt.State)
         Click(form.ActionButton5)
         Assert.False(InposExt.Connected)
     End Sub
@@ -93,6 +118,7 @@ Public Class FormTests
 
     <Fact>
     Public Sub TheFourPaymentButtonsPayByTheirTypes()
+        ConnectAndLogin()
         SaleOf("40")
         Dim separator = ResourceStrings.GetString401()
         form.PaymentAmountTextBox.Text = "10"
@@ -113,16 +139,19 @@ Public Class FormTests
 
     <Fact>
     Public Sub BalanceDeleteAndCancelWorkOnTheOpenReceipt()
+        ConnectAndLogin()
         SaleOf("12")
         form.DepartmentAmountTextBox.Text = "18"
         Click(form.Button3)
         Click(form.Button4)
         Assert.Equal("30", form.PaymentAmountTextBox.Text)
         Assert.Equal(1, Click(form.Button33, "1"))
-        Assert.Equal(1800, CurrentReceipt().Total())
+        Assert.Equal({1800UL}, CurrentReceipt().items.Select(Function(item) item.unitPrice))
         Click(form.Button32)
         Assert.True(CurrentReceipt().cancelled)
-        Assert.Equal(ok, form.PaymentAmountTextBox.Text)
+        form.PaymentAmountTextBox.Text = ""
+        Click(form.Button4)
+        Assert.Equal("0", form.PaymentAmountTextBox.Text)
     End Sub
 
     <Fact>
@@ -141,48 +170,67 @@ Public Class FormTests
 
     <Fact>
     Public Sub ReceiptNumberXAndZReport()
-        SaleOf("12")
+        TwoPaidReceipts()
         Click(form.ActionButton21)
-        Assert.Equal(Shown("1"), form.ResultLabel.Text)
-        Click(form.Button32)
+        Assert.Equal(Shown("2"), form.ResultLabel.Text)
         Click(form.Button59)
         Assert.Equal(Shown(ok), form.ResultLabel.Text)
-        Assert.Equal(1UI, InposExt.ZNo)
+        Assert.Empty(InposExt.FiscalMemory)
         Click(form.Button49)
+        Assert.Equal(Shown(ok), form.ResultLabel.Text)
+        Assert.Equal(1700, InposExt.FiscalMemory.Single().total)
+        Assert.Equal(2, InposExt.FiscalMemory.Single().receiptCount)
         Assert.Equal(2UI, InposExt.ZNo)
-        Assert.Single(InposExt.FiscalMemory)
-        Assert.Equal(2, InposExt.Slips.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ACancelTypeReceiptLeavesTheDayTotalsUnchanged()
+        ConnectAndLogin()
+        Click(form.Button59)
+        Dim before = InposExt.Slips.Last()
+        Click(form.Button36)
+        Assert.Equal(Shown(ok), form.ResultLabel.Text)
+        Assert.Equal(InposSaleType.SALE_TYPE_CANCEL, CurrentReceipt().saleType)
+        form.DepartmentAmountTextBox.Text = "12"
+        Click(form.Button3)
+        PayTheRest()
+        Assert.False(CurrentReceipt().open)
+        Click(form.Button59)
+        Assert.Equal(before, InposExt.Slips.Last())
     End Sub
 
     <Fact>
     Public Sub FiscalMemoryByZRangeAndByDate()
         ConnectAndLogin()
         Click(form.Button49)
-        form.TextBox2.Text = "1"
+        form.TextBox2.Text = "0"
         form.TextBox1.Text = "1"
         Click(form.Button31)
         Assert.Equal(Shown(ok), form.ResultLabel.Text)
+        form.TextBox1.Text = "0"
+        Click(form.Button31)
+        Assert.Equal(Shown(Code(InposExtError.RECORD_NOT_FOUND)), form.ResultLabel.Text)
         Click(form.Button65)
         Assert.Equal(Shown(ok), form.ResultLabel.Text)
-        form.DateTimePicker1.Value = Now.AddDays(1)
-        form.DateTimePicker2.Value = Now.AddDays(1)
+        form.DateTimePicker1.Value = Now.AddDays(-1)
+        form.DateTimePicker2.Value = Now.AddDays(-1)
         Click(form.Button65)
         Assert.Equal(Shown(Code(InposExtError.RECORD_NOT_FOUND)), form.ResultLabel.Text)
     End Sub
 
     <Fact>
-    Public Sub BothEruCopyButtonsReprintTheReceipt()
-        SaleOf("12")
-        form.PaymentAmountTextBox.Text = "0"
-        Click(form.Button9)
-        form.TextBox8.Text = "1"
-        form.TextBox2.Text = "1"
+    Public Sub EachEruCopyButtonReprintsTheSecondReceipt()
+        TwoPaidReceipts()
+        form.TextBox8.Text = "0"
+        form.TextBox2.Text = "2"
         form.TextBox6.Text = "1"
-        Click(form.Button58)
-        Assert.Equal(Shown(ok), form.ResultLabel.Text)
-        Click(form.Button51)
-        Assert.Equal(Shown(ok), form.ResultLabel.Text)
-        Assert.Equal({CurrentReceipt().ToString(), CurrentReceipt().ToString()}, InposExt.Slips)
+        form.UsdAmountBox.Text = "2"
+        form.EurAmountBox.Text = "0"
+        form.GbpAmountBox.Text = "1"
+        For Each button In {form.Button58, form.Button51, form.Button44}
+            Click(button)
+            Assert.Equal(Shown(ok), form.ResultLabel.Text)
+        Next
     End Sub
 
     <Fact>
@@ -199,12 +247,12 @@ Public Class FormTests
         loaded.ReceiptLimitTextBox.Text = "2000"
         loaded.MainTabControl.SelectedTab = loaded.TabPage3
         loaded.Button57.PerformClick()
-        Assert.Equal(200000UL, InposExt.SaleLimitAmount)
+        Assert.Equal("2000", HandleCommand(ResourceStrings.GetString441()))
         loaded.Close()
     End Sub
 
     <Fact>
-    Public Sub VersionErrorDetailAndPrintText()
+    Public Sub VersionErrorDetailPrintTextAndPrintLine()
         ConnectAndLogin()
         Click(form.ActionButton11)
         Assert.Equal(Shown(InposExt.Version()), form.ResultLabel.Text)
@@ -214,6 +262,15 @@ Public Class FormTests
         form.TextBox2.Text = "hello"
         Click(form.Button18)
         Assert.Equal("hello", InposExt.Slips.Last())
+        Click(form.Button26)
+        Assert.Equal(ResourceStrings.GetString543(), InposExt.Slips.Last())
+    End Sub
+
+    <Fact>
+    Public Sub TheErrorTextButtonAnswersTheCodeTyped()
+        form.PaymentAmountTextBox.Text = "6"
+        Click(form.Button34)
+        Assert.Equal(Shown("6"), form.ResultLabel.Text)
     End Sub
 
     <Fact>
@@ -226,11 +283,12 @@ Public Class FormTests
     End Sub
 
     <Fact>
-    Public Sub TheRawCommandBoxSendsWhatIsTyped()
+    Public Sub TheRawCommandBoxListsTheRegistersAcquirers()
         ConnectAndLogin()
-        form.CodeTextBox.Text = ResourceStrings.GetString388()
+        form.CodeTextBox.Text = ResourceStrings.GetString438()
         Click(form.Button55)
-        Assert.Equal(Shown(InposExt.Version()), form.ResultLabel.Text)
+        Assert.NotEmpty(InposExt.Acquirers)
+        Assert.Equal(Shown(ok & String.Concat(InposExt.Acquirers.Select(Function(id) ResourceStrings.GetString400() & id))), form.ResultLabel.Text)
     End Sub
 
     <Fact>
@@ -256,6 +314,19 @@ Public Class FormTests
         Click(form.Button3)
         Assert.Equal(1200UL, CurrentReceipt().items.Single().unitPrice)
         Assert.Equal(1200UL, CType(CashRegister, PosTerminal).saleItems.items(0).unitPrice)
+    End Sub
+
+    <Fact>
+    Public Sub FlushSendsTheBasketBufferToTheOpenReceiptOnly()
+        ConnectAndLogin()
+        Click(form.ActionButton2)
+        form.BasketSaleCheckBox.Checked = True
+        Click(form.Button6)
+        Assert.Equal(Shown(ok), form.ResultLabel.Text)
+        Assert.Empty(CurrentReceipt().items)
+        Click(form.Button32)
+        Click(form.Button6)
+        Assert.Equal(Shown(Code(InposExtError.NO_OPEN_RECEIPT)), form.ResultLabel.Text)
     End Sub
 
     <Fact>

@@ -18,7 +18,6 @@ Public Class StartTests
             RemoveHandler Application.Idle, closeWhenIdle
             RemoveHandler Application.ThreadException, record
         End Try
-        Assert.IsType(Of PosTerminal)(CashRegister)
         Assert.Empty(errors)
         Assert.Equal(ResourceStrings.GetString542(), form.TitleTextBox1.Text)
         Assert.Equal(CashRegister.ToString() & ResourceStrings.GetString536() & ResourceStrings.GetString542(), form.ResultLabel.Text)

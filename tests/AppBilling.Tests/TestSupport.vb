@@ -17,7 +17,6 @@ Public Module TestSupport
         InposExt.Journal.Clear()
         InposExt.FiscalMemory.Clear()
         InposExt.Slips.Clear()
-        InposExt.Acquirers.Clear()
         InposExt.SaleLimitAmount = 0
         Launcher.sepetsatis = ResourceStrings.GetString426()
     End Sub
@@ -30,10 +29,6 @@ Public Module TestSupport
         Return HandleCommand(ResourceStrings.GetString381() & Fields(ResourceStrings.GetString379(), Port, Serial, False.ToString(), ResourceStrings.GetString68()) & ResourceStrings.GetString362())
     End Function
 
-    Public Function Login() As String
-        Return HandleCommand(ResourceStrings.GetString387() & Fields(ResourceStrings.GetString57(), ResourceStrings.GetString68()) & ResourceStrings.GetString362())
-    End Function
-
     Public Function StartSale() As String
         Return HandleCommand(ResourceStrings.GetString357())
     End Function
@@ -44,27 +39,6 @@ Public Module TestSupport
     Public Function Sell(amount As String) As String
         Return HandleCommand(ResourceStrings.GetString373() & amount & ResourceStrings.GetString371() & Fields(indirim.tip, indirim.tutar, anlikdoviz) & ResourceStrings.GetString362())
     End Function
-
-    Public Function PayCash(amount As String) As String
-        Return HandleCommand(ResourceStrings.GetString370() & amount & ResourceStrings.GetString371() & Fields(Nothing, anlikdoviz, "", "", "") & ResourceStrings.GetString362())
-    End Function
-
-    Public Function PayCard(amount As String) As String
-        Return HandleCommand(ResourceStrings.GetString359() & Fields(amount, anlikdoviz, "", "", "") & ResourceStrings.GetString362())
-    End Function
-
-    ''' <summary>
-    ''' A connected, logged-in register with an open receipt holding the given amounts.
-    ''' </summary>
-    Public Sub OpenSale(ParamArray amounts() As String)
-        ResetRegister()
-        Connect()
-        Login()
-        StartSale()
-        For Each amount In amounts
-            Sell(amount)
-        Next
-    End Sub
 
     Public Function CurrentReceipt() As JournalReceipt
         Return InposExt.Journal.Last()
