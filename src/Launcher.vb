@@ -69,7 +69,7 @@ Public Module Launcher
 
     Public Function ShowQuestion(message As String)
         Dim msgtitle As String = ResourceStrings.GetString84()
-        Dim msgstyle As MsgBoxStyle = MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel + MsgBoxStyle.Question
+        Dim msgstyle As MsgBoxStyle = MsgBoxStyle.OkCancel + MsgBoxStyle.Question
         Dim mesaj = MsgBox(message, msgstyle, msgtitle) 'confirm dialog mesajları
         Return mesaj
     End Function
@@ -239,7 +239,7 @@ Public Module Launcher
     Public Function ParseHexString(text As String) As Byte()
         If Not Object.Equals(text, Nothing) AndAlso Not Object.Equals(text, ResourceStrings.GetString4()) Then
             text = text.Replace(ResourceStrings.GetString358(), ResourceStrings.GetString4())
-            If text.Length Mod 2 <> 0 Then text &= ResourceStrings.GetString358()
+            If text.Length Mod 2 <> 0 Then text &= 0
             ' With even length the division is exact. For example, 0A1B (containing no
             ' GetString358) gives bytes 10 and 27. Characters that are not hex make Convert.ToByte
             ' throw FormatException.
@@ -279,7 +279,7 @@ Public Module Launcher
             sonuc = False
         ElseIf Not Integer.TryParse(portText, deger) Then
             sonuc = False
-        ElseIf port < 1024 OrElse port > 65335 Then
+        ElseIf port < 1024 OrElse port > 65535 Then
             sonuc = False
         Else
             sonuc = True
@@ -289,10 +289,11 @@ Public Module Launcher
 
 #Region "KOMUT GONDER"
     Public Function HandleCommand(command As String) As String
+        Dim yenidenDenendi As Boolean = False
 ' Retry point. After a NullReferenceException or one of the two exception messages matched below,
 ' the terminal is closed and reinitialised with the stored connection settings, and the whole
-' command is handled again from here, with logging, splitting and dispatch repeated. Each pass
-' starts from the same command text.
+' command is handled again from here, once, with logging, splitting and dispatch repeated. Each
+' pass starts from the same command text.
 FERIS:
         Dim logKomut As String = command
         Dim komutAdi As String = If(command Is Nothing, Nothing, command.Split(New String() {ResourceStrings.GetString465()}, StringSplitOptions.None)(0))
@@ -547,16 +548,19 @@ FERIS:
             End If
             UpdateStatusAndLog(CashRegister.ToString + ResourceStrings.GetString536() & cevap) 'log sistemi icin mesaj
             Return cevap
-        Catch ex1 As NullReferenceException
+        Catch ex1 As NullReferenceException When Not yenidenDenendi
             ' A NullReferenceException anywhere in the Try, including one raised by a Nothing
-            ' command at the split, is handled as a lost connection.
+            ' command at the split, is handled as a lost connection. A second one is returned as
+            ' the reply by the handler below.
+            yenidenDenendi = True
             CashRegister.CloseTerminal(okcbaglanti_serino)
             CashRegister.InitializeTerminal(okcbaglanti_tip, okcbaglanti_adres, okcbaglanti_serino, sepetsatis, yoneticisifre)
             GoTo FERIS
         Catch ex As Exception
-            ' The reconnect happens only on an exact match of these two messages. A driver message
-            ' that differs in any character falls through and is returned as the reply.
-            If ex.Message = ResourceStrings.GetString537() Or ex.Message = ResourceStrings.GetString538() Then
+            ' The reconnect happens only on an exact match of these two messages, and only once. A
+            ' driver message that differs in any character falls through and is returned as the reply.
+            If (ex.Message = ResourceStrings.GetString537() Or ex.Message = ResourceStrings.GetString538()) AndAlso Not yenidenDenendi Then
+                yenidenDenendi = True
                 CashRegister.CloseTerminal(okcbaglanti_serino)
                 CashRegister.InitializeTerminal(okcbaglanti_tip, okcbaglanti_adres, okcbaglanti_serino, sepetsatis, yoneticisifre)
                 GoTo FERIS

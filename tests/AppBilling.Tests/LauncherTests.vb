@@ -29,6 +29,7 @@ Public Class LauncherTests
         Assert.True(IsValidIpAddress("127.0.0.1"))
         Assert.False(IsValidIpAddress("no address"))
         Assert.True(IsValidPort(8080))
+        Assert.True(IsValidPort(65535))
         Assert.False(IsValidPort(80))
         Assert.False(IsValidPort(70000))
     End Sub
@@ -62,6 +63,10 @@ Public Class LauncherTests
     Public Sub HandleCommandAnswersUnknownAndMalformedCommands()
         Assert.Equal(ResourceStrings.GetString533() & "nope", HandleCommand("nope" & ResourceStrings.GetString465()))
         Assert.Equal(New IndexOutOfRangeException().Message, HandleCommand("nope"))
+        Connect()
+        Dim reply = Threading.Tasks.Task.Run(Function() HandleCommand(Nothing))
+        Assert.True(reply.Wait(10000))
+        Assert.StartsWith(New NullReferenceException().Message.TrimEnd("."c), reply.Result)
     End Sub
 
     <Fact>
