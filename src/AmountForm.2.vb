@@ -79,14 +79,16 @@ Partial Public Class AmountForm
     End Sub
 
     Private Sub OnDiscountApplyClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button3.Click
-        ' FormatNumber requires numeric text and throws on anything else. It fixes two decimals,
-        ' so 7.5 becomes "7.50" in a culture that uses '.' as the decimal mark. The separator
-        ' replacement runs after formatting.
+        ' FormatNumber requires numeric text, so anything else is reported and not sent. It fixes
+        ' two decimals, so 7.5 becomes "7.50" in a culture that uses '.' as the decimal mark. The
+        ' separator replacement runs after formatting.
+        If Not IsNumeric(Me.DepartmentAmountTextBox.Text) Then Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString389()) : Return
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString373() & Replace(FormatNumber(Me.DepartmentAmountTextBox.Text, 2), ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString371() & Launcher.indirim.tip & ResourceStrings.GetString360() & Launcher.indirim.tutar & ResourceStrings.GetString360() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
     Private Sub OnDiscountRefundClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button20.Click
+        If Not IsNumeric(Me.DepartmentAmountTextBox.Text) Then Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString389()) : Return
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString374() & Replace(FormatNumber(Me.DepartmentAmountTextBox.Text, 2), ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString371() & Launcher.indirim.tip & ResourceStrings.GetString360() & Launcher.indirim.tutar & ResourceStrings.GetString360() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
@@ -119,16 +121,19 @@ Partial Public Class AmountForm
     Private Sub OnDiscountVariantClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button28.Click
         ' Unlike the other discount handlers, this one joins the amount and the discount type with
         ' GetString384 instead of GetString371.
+        If Not IsNumeric(Me.DepartmentAmountTextBox.Text) Then Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString389()) : Return
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString383() & Replace(FormatNumber(Me.DepartmentAmountTextBox.Text, 2), ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString384() & Launcher.indirim.tip & ResourceStrings.GetString360() & Launcher.indirim.tutar & ResourceStrings.GetString360() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
     Private Sub OnDiscountCancelClick(ByVal sender As Object, ByVal e As EventArgs) Handles ExtraButton2.Click
+        If Not IsNumeric(Me.DepartmentAmountTextBox.Text) Then Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString389()) : Return
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString385() & Replace(FormatNumber(Me.DepartmentAmountTextBox.Text, 2), ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString371() & Launcher.indirim.tip & ResourceStrings.GetString360() & Launcher.indirim.tutar & ResourceStrings.GetString360() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
     Private Sub OnDiscountAdvanceClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button30.Click
+        If Not IsNumeric(Me.DepartmentAmountTextBox.Text) Then Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString389()) : Return
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString386() & Replace(FormatNumber(Me.DepartmentAmountTextBox.Text, 2), ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString371() & Launcher.indirim.tip & ResourceStrings.GetString360() & Launcher.indirim.tutar & ResourceStrings.GetString360() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
@@ -147,17 +152,16 @@ Partial Public Class AmountForm
 
     Private Sub OnCheckAmountClick(ByVal sender As Object, ByVal e As EventArgs) Handles ActionButton25.Click
         ' Val reads only the leading number and always uses '.' as the decimal mark. Empty text,
-        ' "abc" and "0,5" all give 0 and are rejected here. "12abc" gives 12 and passes, and its
-        ' raw text is then sent unchanged.
+        ' "abc" and "0,5" all give 0 and are rejected here. "12abc" gives 12 and passes.
         If Val(Me.PaymentAmountTextBox.Text) = 0 Then
             Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString389())
             Return
         End If
         Me.InfoLabel13.Text = ResourceStrings.GetString80()
         Application.DoEvents()
-        ' The amount goes out as typed, without the separator replacement that the sale handlers
-        ' use.
-        Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString390() & Me.PlateTextBox.Text & ResourceStrings.GetString360() & Me.TcvdNumberTextBox.Text & ResourceStrings.GetString360() & Me.PaymentAmountTextBox.Text & ResourceStrings.GetString362())
+        ' The amount gets the separator replacement that the sale handlers use, and the command's
+        ' case restores it.
+        Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString390() & Me.PlateTextBox.Text & ResourceStrings.GetString360() & Me.TcvdNumberTextBox.Text & ResourceStrings.GetString360() & Replace(Me.PaymentAmountTextBox.Text, ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
@@ -199,6 +203,7 @@ Partial Public Class AmountForm
         Dim dict As Dictionary(Of String, String) = New Dictionary(Of String, String)()
         dict.Clear()
         dict.Add(949, ResourceStrings.GetString397())
+        target.DataSource = Nothing
         target.Items.Clear()
         target.DataSource = New BindingSource(dict, Nothing)
         target.DisplayMember = ResourceStrings.GetString398()
@@ -226,7 +231,8 @@ Partial Public Class AmountForm
         End Try
 
         ' The list is bound a second time so the combo shows the entries parsed above and not only
-        ' the seed entry.
+        ' the seed entry. The first binding is released before the items are cleared.
+        target.DataSource = Nothing
         target.Items.Clear()
         target.DataSource = New BindingSource(dict, Nothing)
         target.DisplayMember = ResourceStrings.GetString398()

@@ -26,9 +26,8 @@ Partial Public Class AmountForm
     End Sub
 
     Private Sub SendDateRange(sender As Object, e As System.EventArgs) Handles Button24.Click
-        ' The dates are joined with VB's default Date-to-String conversion, so their text follows
-        ' the current culture. SendDailyDetail formats its date explicitly instead.
-        sonuc = HandleCommand(ResourceStrings.GetString407() & DateTimePicker1.Value & ResourceStrings.GetString360() & DateTimePicker2.Value & ResourceStrings.GetString360() & TextBox6.Text & ResourceStrings.GetString362())
+        ' The dates are formatted as SendDailyDetail formats its date, whatever the culture.
+        sonuc = HandleCommand(ResourceStrings.GetString407() & DateTimePicker1.Value.ToString(ResourceStrings.GetString365()) & ResourceStrings.GetString360() & DateTimePicker2.Value.ToString(ResourceStrings.GetString365()) & ResourceStrings.GetString360() & TextBox6.Text & ResourceStrings.GetString362())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 
@@ -38,7 +37,7 @@ Partial Public Class AmountForm
     End Sub
 
     Private Sub SendPeriod(sender As Object, e As System.EventArgs) Handles Button65.Click
-        sonuc = HandleCommand(ResourceStrings.GetString410() & DateTimePicker1.Value & ResourceStrings.GetString360() & DateTimePicker2.Value & ResourceStrings.GetString362())
+        sonuc = HandleCommand(ResourceStrings.GetString410() & DateTimePicker1.Value.ToString(ResourceStrings.GetString365()) & ResourceStrings.GetString360() & DateTimePicker2.Value.ToString(ResourceStrings.GetString365()) & ResourceStrings.GetString362())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 
@@ -80,12 +79,15 @@ Partial Public Class AmountForm
         End Try
         ' When no record parsed, both boxes keep their current items and binding.
         If lookup.Count = 0 Then Exit Sub
+        ' A box bound by an earlier call is released first, as bound items cannot be cleared.
+        primaryBox.DataSource = Nothing
         primaryBox.Items.Clear()
         primaryBox.DataSource = New System.Windows.Forms.BindingSource(lookup, Nothing)
         primaryBox.DisplayMember = ResourceStrings.GetString398()
         primaryBox.ValueMember = ResourceStrings.GetString399()
         If secondaryBox Is Nothing = False Then
             Try
+                secondaryBox.DataSource = Nothing
                 secondaryBox.Items.Clear()
                 ' A separate BindingSource over the same dictionary lets the second box keep its
                 ' own selection instead of following the first.
@@ -255,6 +257,7 @@ Partial Public Class AmountForm
             ' yoneticisifre.
             posiçer = Replace(Replace(Replace(posiçer, ResourceStrings.GetString425(), 1), ResourceStrings.GetString426(), 0), ResourceStrings.GetString360(), ResourceStrings.GetString361())
             Dim kaydetSonuc As String = HandleCommand(ResourceStrings.GetString427() & posiçer & ResourceStrings.GetString360() & yoneticisifre & ResourceStrings.GetString362())
+            UpdateStatusAndLog(Name & ResourceStrings.GetString358() & kaydetSonuc)
         Catch ex As Exception
             ' Only failures outside the inner catches reach the log, for example deps holding
             ' fewer than eight entries. In that case nothing is sent.

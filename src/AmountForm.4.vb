@@ -13,10 +13,10 @@ Partial Class AmountForm
         ' A single element means the record separator was absent. Launcher.deps and the controls
         ' then keep whatever they held before.
         If dtSettings.Length = 1 Then : Exit Sub : End If
-        ' ReDim takes an upper bound, so this makes dtSettings.Length slots. The loop below fills
-        ' one fewer. For example, eight records plus a trailing separator split into 9 parts,
-        ' giving deps(0..8) with only 0..7 filled.
-        ReDim Launcher.deps(dtSettings.Length - 1)
+        ' ReDim takes an upper bound, so this makes one slot per record, the slots the loop below
+        ' fills. For example, eight records plus a trailing separator split into 9 parts, giving
+        ' deps(0..7).
+        ReDim Launcher.deps(dtSettings.Length - 2)
 
         For i = 0 To dtSettings.Length - 2
             ' Field order in a record is kdvid, kdvorani, isim, limit, IsFoodTax. A record with
@@ -147,27 +147,31 @@ Partial Class AmountForm
 
     ''' <summary>
     ''' FormatNumber rounds the typed amount to two decimals in the current culture's format, then
-    ''' one character is substituted for another. Non-numeric text makes FormatNumber throw
-    ''' InvalidCastException. The reply overwrites the shared Launcher.sonuc, as every handler here
-    ''' does.
+    ''' one character is substituted for another. Non-numeric text is reported and not sent, as
+    ''' FormatNumber would throw on it. The reply overwrites the shared Launcher.sonuc, as every
+    ''' handler here does.
     ''' </summary>
     Private Sub ConvertAmountToFirstCurrency(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton39.Click
+        If Not IsNumeric(DepartmentAmountTextBox.Text) Then Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString389()) : Return
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString431() & Replace(FormatNumber(DepartmentAmountTextBox.Text, 2), ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString371() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
 
     End Sub
 
     Private Sub ConvertAmountToSecondCurrency(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton40.Click
+        If Not IsNumeric(DepartmentAmountTextBox.Text) Then Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString389()) : Return
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString432() & Replace(FormatNumber(DepartmentAmountTextBox.Text, 2), ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString371() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
     Private Sub ConvertAmountToThirdCurrency(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton41.Click
+        If Not IsNumeric(DepartmentAmountTextBox.Text) Then Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString389()) : Return
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString433() & Replace(FormatNumber(DepartmentAmountTextBox.Text, 2), ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString371() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
     Private Sub ConvertAmountToFourthCurrency(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton42.Click
+        If Not IsNumeric(DepartmentAmountTextBox.Text) Then Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString389()) : Return
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString434() & Replace(FormatNumber(DepartmentAmountTextBox.Text, 2), ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString371() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
@@ -176,6 +180,7 @@ Partial Class AmountForm
     ''' Sends exactly the same command as ConvertAmountToFourthCurrency.
     ''' </summary>
     Private Sub RepeatFourthCurrencyConversion(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton43.Click
+        If Not IsNumeric(DepartmentAmountTextBox.Text) Then Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString389()) : Return
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString434() & Replace(FormatNumber(DepartmentAmountTextBox.Text, 2), ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString371() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub

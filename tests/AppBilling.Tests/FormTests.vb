@@ -330,12 +330,15 @@ Public Class FormTests
     End Sub
 
     <Fact>
-    Public Sub TheAmountCheckSendsNothingWithoutAnAmount()
+    Public Sub TheAmountButtonsSendNothingWithoutAnAmount()
         ConnectAndLogin()
         form.PaymentAmountTextBox.Text = ""
         Launcher.sonuc = Nothing
-        Click(form.ActionButton25)
-        Assert.Equal(form.Name & ResourceStrings.GetString389(), form.ResultLabel.Text)
+        form.DepartmentAmountTextBox.Text = ""
+        For Each button In {form.ActionButton25, form.Button3, form.ActionButton39}
+            Click(button)
+            Assert.Equal(form.Name & ResourceStrings.GetString389(), form.ResultLabel.Text)
+        Next
         Assert.Null(Launcher.sonuc)
     End Sub
 End Class
