@@ -257,7 +257,7 @@ Public Class PosTerminal
     Public Overrides Function GetZNumber() As String
         Dim zNo As UInteger = 0
         Launcher.sonuc = Inpos.InposExt.CurrentZ(Me.timeout, zNo)
-        Return IIf(Launcher.sonuc = 0, zNo.ToString(), Err.ToString())
+        Return IIf(Launcher.sonuc = 0, zNo.ToString(), Launcher.sonuc)
     End Function
 
     Public Overrides Function GetReceiptNumber() As String
@@ -265,7 +265,7 @@ Public Class PosTerminal
         Dim sTotals As New InposEcrSaleTotals()
         ' The receipt number is read from the receipt structure passed to SaleState.
         Launcher.sonuc = Inpos.InposExt.SaleState(Me.timeout, sstate, sTotals, receipt)
-        Return IIf(Launcher.sonuc = 0, receipt.receiptNo.ToString(), Err.ToString())
+        Return IIf(Launcher.sonuc = 0, receipt.receiptNo.ToString(), Launcher.sonuc)
     End Function
 
     Public Overrides Function PrintEruCopy(mali_toplam_mi As String, belgeid As String, kopya_no As String) As String
@@ -473,7 +473,7 @@ Public Class PosTerminal
 
         ' When the amount covers the rest, EndSale closes the receipt with the chosen payment
         ' type. Otherwise AddPayment records a partial payment and the receipt stays open.
-        If (toplam = 0) Or (toplam = avansTutar) Then
+        If (toplam = 0) Or (toplam = avansTutar * 100) Then
             Launcher.sonuc = Inpos.InposExt.EndSale(CInt(odemetipi))
         Else
             Launcher.sonuc = Inpos.InposExt.AddPayment(CInt(odemetipi), CULng(toplam))
@@ -492,9 +492,9 @@ Public Class PosTerminal
         ' error. It also stops when a payment appears in the totals.
         For i = 0 To 1000
             Thread.Sleep(30)
-            sstate = InposExt.SaleState(Me.timeout, sstate, sTotals, receipt)
+            InposExt.SaleState(Me.timeout, sstate, sTotals, receipt)
 
-            ecrstate = InposExt.EcrState(Me.timeout, ecrstate)
+            InposExt.EcrState(Me.timeout, ecrstate)
             exterror = InposExt.ReceiptData(Me.timeout, receipt, sTotals)
 
             Launcher.UpdateStatusAndLog(i & ResourceStrings.GetString553() & sstate.ToString & ResourceStrings.GetString554() & exterror.ToString & ResourceStrings.GetString555() & ecrstate.ToString)
@@ -526,11 +526,11 @@ Public Class PosTerminal
             End If
         Next
 
-        ' Reached only when polling never returned. Invoice and return sales are then closed with
-        ' the invoice data stored when the sale started.
-        If (satistipi = InposSaleType.SALE_TYPE_INVOICE) Then
+        ' Reached only when polling never returned. Invoice and return sales whose payment call
+        ' succeeded are then closed with the invoice data stored when the sale started.
+        If (Launcher.sonuc = 0 And satistipi = InposSaleType.SALE_TYPE_INVOICE) Then
             Launcher.sonuc = Inpos.InposExt.EndSaleWithInvoice(faturabilgisi)
-        ElseIf (satistipi = InposSaleType.SALE_TYPE_RETURN) Then
+        ElseIf (Launcher.sonuc = 0 And satistipi = InposSaleType.SALE_TYPE_RETURN) Then
             Launcher.sonuc = Inpos.InposExt.EndSaleWithInvoice(faturabilgisi)
         End If
 

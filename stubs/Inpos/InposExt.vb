@@ -82,7 +82,8 @@ Public Module InposExt
     End Sub
 
     ''' <summary>
-    ''' The current receipt's totals. A cancelled receipt leaves nothing to pay.
+    ''' The current receipt's totals, amountToPay being what its payments leave to pay. A cancelled
+    ''' receipt leaves nothing to pay.
     ''' </summary>
     Private Sub FillTotals(ByRef totals As InposEcrSaleTotals)
         Dim r As JournalReceipt = Current()
@@ -91,7 +92,7 @@ Public Module InposExt
         totals.totalAmount = r.Total()
         totals.cashPaymentAmount = r.cash
         totals.creditCardPaymentAmount = r.card
-        totals.amountToPay = r.Total()
+        totals.amountToPay = Math.Max(0, r.Total() - r.cash - r.card)
     End Sub
 
     Private Sub FillReceipt(ByRef receipt As InposEcrReceipt)

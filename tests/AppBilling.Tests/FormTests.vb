@@ -123,15 +123,13 @@ Public Class FormTests
         Dim separator = ResourceStrings.GetString401()
         form.PaymentAmountTextBox.Text = "10"
         Click(form.Button37)
-        Assert.Equal(Shown(Reply(1000 & separator & 0)), form.ResultLabel.Text)
-        form.PaymentAmountTextBox.Text = "10"
+        Assert.Equal(Shown(ResourceStrings.GetString58()), form.ResultLabel.Text)
+        Assert.Equal({1000L, 0L}, {CurrentReceipt().cash, CurrentReceipt().card})
         Click(form.Button9)
-        Assert.Equal(Shown(Reply(1000 & separator & 1000)), form.ResultLabel.Text)
-        form.PaymentAmountTextBox.Text = "10"
+        Assert.Equal({1000L, 1000L}, {CurrentReceipt().cash, CurrentReceipt().card})
         Click(form.Button10)
-        Assert.Equal(Shown(Reply(1000 & separator & 2000)), form.ResultLabel.Text)
+        Assert.Equal({1000L, 2000L}, {CurrentReceipt().cash, CurrentReceipt().card})
         form.PaymentComboBox.SelectedIndex = 0
-        form.PaymentAmountTextBox.Text = "0"
         Click(form.Button7)
         Assert.Equal(Shown(Reply(2000 & separator & 2000)), form.ResultLabel.Text)
         Assert.False(CurrentReceipt().open)
@@ -166,6 +164,9 @@ Public Class FormTests
             Click(form.Button32)
         Next
         Assert.Equal(3, InposExt.Journal.Count)
+        PayTheRest()
+        Assert.Equal(Shown(Code(InposExtError.NO_OPEN_RECEIPT)), form.ResultLabel.Text)
+        Assert.Null(CurrentReceipt().invoice.invoiceNo)
     End Sub
 
     <Fact>
