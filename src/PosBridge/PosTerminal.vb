@@ -153,8 +153,7 @@ Namespace Global.PosBridge
 
 		Public Overrides Function StartSaleWithTypeThree(line As String, a As String, b As String) As String
 			' The sale type is sent once before StartSale, with its result ignored, and again
-			' after the sale starts. satistipi keeps its previous value, so CompleteSale and
-			' AddPayment branch on the type left by the last sale started elsewhere.
+			' after the sale starts, when satistipi records it for CompleteSale and AddPayment.
 			InposExt.SetSaleType(timeout, InposSaleType.Internet)
 			sonuc = InposExt.StartSale(timeout)
 			If sonuc = InposExtError.Success Then
@@ -163,6 +162,7 @@ Namespace Global.PosBridge
 				' As at StartRegularSale, sonuc now holds the Z-number read result.
 				If sonuc = InposExtError.Success Then
 					sonuc = InposExt.SetSaleType(timeout, InposSaleType.Internet)
+					satistipi = InposSaleType.Internet
 				End If
 			End If
 
@@ -196,8 +196,8 @@ Namespace Global.PosBridge
 
 			Dim l As UInt32 = 0
 			sonuc = InposExt.CurrentZ(timeout, l)
-			' IIf evaluates both branches before choosing, so Err() is read even on success.
-			Return IIf(sonuc = InposExtError.Success, l.ToString(), Err().ToString())
+			' On failure the status code is returned, so the sale starts' numeric conversion holds.
+			Return IIf(sonuc = InposExtError.Success, l.ToString(), sonuc)
 		End Function
 
 		Public Overrides Function GetReceiptNumber() As String
@@ -206,7 +206,7 @@ Namespace Global.PosBridge
 			' SaleState fills the shared receipt field, so every call here refreshes receipt for
 			' later readers.
 			sonuc = InposExt.SaleState(timeout, saleState, saleTotals, receipt)
-			Return IIf(sonuc = InposExtError.Success, receipt.receiptNo.ToString(), Err().ToString())
+			Return IIf(sonuc = InposExtError.Success, receipt.receiptNo.ToString(), sonuc)
 		End Function
 
 		Public Overrides Function FallbackThreeArgs(ByVal line As String, b As String, c As String) As String
@@ -403,7 +403,8 @@ Namespace Global.PosBridge
 			' The amount is sent in hundredths, e.g. "25.5" becomes 2550. Both the
 			' string-to-number conversion and the total text follow the current culture.
 			sonuc = InposExt.AddPayment(p1, amount * 100.0)
-			' Invoice sales are closed here as well, exactly as in CompleteSale.
+			If sonuc <> InposExtError.Success Then Return ResultText(sonuc)
+			' Invoice sales are closed here as well, once the payment succeeded, as in CompleteSale.
 			If satistipi = InposSaleType.Normal OrElse satistipi = InposSaleType.Banka Then
 			ElseIf satistipi = InposSaleType.Invoice Then
 				sonuc = InposExt.EndSaleWithInvoice(faturabilgisi)
@@ -529,11 +530,12 @@ Namespace Global.PosBridge
 		Public Overrides Function GetSaleLimit() As String
 			Dim value As UInt32 = timeout
 			Dim limit As Integer
-			InposExt.SaleLimit(value, limit)
+			sonuc = InposExt.SaleLimit(value, limit)
+			If sonuc <> InposExtError.Success Then Return ResultText(sonuc)
 			' The limit is in hundredths, e.g. 12345 gives "123.45", with a comma separator turned
-			' into a dot. SaleLimit's own result is not checked.
+			' into a dot.
 			sonuc = Replace(limit / 100, ",", ".")
-			Return ResultText(sonuc)
+			Return sonuc
 		End Function
 
 		Public Overrides Function SetSaleLimit(a As String) As String
