@@ -1,5 +1,5 @@
 Imports System.IO.Ports
-Imports InposExt.Net
+Imports Inpos
 
 Partial Public Class AmountForm
     Inherits System.Windows.Forms.Form
