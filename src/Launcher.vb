@@ -70,8 +70,7 @@ Public Module Launcher
     Public Function ShowQuestion(message As String)
         Dim msgtitle As String = ResourceStrings.GetString84()
         Dim msgstyle As MsgBoxStyle = MsgBoxStyle.OkCancel + MsgBoxStyle.Question
-        Dim mesaj = MsgBox(message, msgstyle, msgtitle) 'confirm dialog mesajları
-        Return mesaj
+        Return MsgBox(message, msgstyle, msgtitle) 'confirm dialog mesajları
     End Function
 #End Region
 
@@ -158,7 +157,6 @@ Public Module Launcher
         Dim xx As Integer = offset + length
         If xx > data.Length Then Return 0
         Dim sonuc As UShort = 0
-        Dim bytes() As Byte
         For i = offset To xx - 1
             sonuc = sonuc Xor data(i)
             For j = 0 To 7
@@ -169,8 +167,6 @@ Public Module Launcher
                 End If
             Next
         Next
-        bytes = BitConverter.GetBytes(sonuc)
-        Array.Reverse(bytes)
         Return sonuc
     End Function
 
@@ -201,8 +197,7 @@ Public Module Launcher
         ' Returns Nothing rather than an empty array for Nothing or GetString4 input, so callers
         ' must check for Nothing.
         If Not Object.Equals(text, Nothing) AndAlso Not Object.Equals(text, ResourceStrings.GetString4()) Then
-            Dim result As Byte() = Encoding.Default.GetBytes(text)
-            Return result
+            Return Encoding.Default.GetBytes(text)
         Else
             Return Nothing
         End If
@@ -223,8 +218,6 @@ Public Module Launcher
             ' available.
             byt_ansi = Encoding.Convert(en_utf8, en_949, byt_utf8)
 
-
-            Dim ansstr As String = en_949.GetString(byt_ansi)
             Return byt_ansi
         Else
             Return Nothing
@@ -304,32 +297,30 @@ FERIS:
         UpdateStatusAndLog(CashRegister.ToString + ResourceStrings.GetString464() & logKomut) 'log sistemi icin mesaj
         Try
             Dim cevap As String = ResourceStrings.GetString4()
-            Dim _cevap() As String = command.Split(New String() {ResourceStrings.GetString465()}, StringSplitOptions.None)
-            Dim _paramcevap As String = _cevap(0)
             ' Parameters come from the text before the first GetString362, then the part after the
             ' first GetString465, split on GetString360. For example, name·a|b with · as
             ' GetString465 and | as GetString360 gives {"a", "b"}. A command without GetString465
             ' throws IndexOutOfRangeException here. That exception goes to the general handler and
             ' comes back as the reply.
-            Dim nameoffunction() As String = command.Split(New String() {ResourceStrings.GetString362()}, StringSplitOptions.None)(0).Split(New String() {ResourceStrings.GetString465()}, StringSplitOptions.None)(1).Split(New String() {ResourceStrings.GetString360()}, StringSplitOptions.None)
-            Select Case _paramcevap
+            Dim parametreler() As String = command.Split(New String() {ResourceStrings.GetString362()}, StringSplitOptions.None)(0).Split(New String() {ResourceStrings.GetString465()}, StringSplitOptions.None)(1).Split(New String() {ResourceStrings.GetString360()}, StringSplitOptions.None)
+            Select Case komutAdi
                 Case ResourceStrings.GetString466()
                     ' These fields are what the reconnect in the Catch blocks reuses. Until this
                     ' command has succeeded once, a reconnect uses whatever they still hold.
-                    okcbaglanti_tip = nameoffunction(0)
-                    okcbaglanti_adres = nameoffunction(1)
-                    okcbaglanti_serino = nameoffunction(2)
+                    okcbaglanti_tip = parametreler(0)
+                    okcbaglanti_adres = parametreler(1)
+                    okcbaglanti_serino = parametreler(2)
                     ' CBool throws InvalidCastException on text that is not boolean. By then the
                     ' three fields above have already been overwritten, and InitializeTerminal is
                     ' not called.
-                    sepetsatis = CBool(nameoffunction(3))
-                    yoneticisifre = nameoffunction(4)
+                    sepetsatis = CBool(parametreler(3))
+                    yoneticisifre = parametreler(4)
 
                     ' Argument 3 reaches the driver lowercased, while the field above stores it
                     ' converted by CBool.
-                    cevap = CashRegister.InitializeTerminal(nameoffunction(0), nameoffunction(1), nameoffunction(2), nameoffunction(3).ToLower, nameoffunction(4))
+                    cevap = CashRegister.InitializeTerminal(parametreler(0), parametreler(1), parametreler(2), parametreler(3).ToLower, parametreler(4))
                 Case ResourceStrings.GetString467()
-                    cevap = CashRegister.CloseTerminal(nameoffunction(0))
+                    cevap = CashRegister.CloseTerminal(parametreler(0))
 
                 Case ResourceStrings.GetString468()
                     cevap = CashRegister.GetVersion()
@@ -338,13 +329,13 @@ FERIS:
                     cevap = CashRegister.PrintLine()
 
                 Case ResourceStrings.GetString470()
-                    cevap = CashRegister.PrintText(nameoffunction(0))
+                    cevap = CashRegister.PrintText(parametreler(0))
 
                 Case ResourceStrings.GetString471()
                     cevap = CashRegister.GetZNumber()
 
                 Case ResourceStrings.GetString472()
-                    cevap = CashRegister.PrintEruCopy(nameoffunction(0), nameoffunction(1), nameoffunction(2))
+                    cevap = CashRegister.PrintEruCopy(parametreler(0), parametreler(1), parametreler(2))
 
                 Case ResourceStrings.GetString473()
                     cevap = CashRegister.GetReceiptNumber()
@@ -359,23 +350,23 @@ FERIS:
                     cevap = CashRegister.EnsureReadyAndStartSale()
 
                 Case ResourceStrings.GetString477()
-                    cevap = CashRegister.NotAvailable2(nameoffunction(0), nameoffunction(1), nameoffunction(2), nameoffunction(3))
+                    cevap = CashRegister.NotAvailable2(parametreler(0), parametreler(1), parametreler(2), parametreler(3))
 
                 Case ResourceStrings.GetString478()
-                    cevap = CashRegister.StartInvoiceSale(nameoffunction(0), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
+                    cevap = CashRegister.StartInvoiceSale(parametreler(0), parametreler(1), parametreler(2), parametreler(3), parametreler(4))
 
                 Case ResourceStrings.GetString479()
-                    cevap = CashRegister.StartInvoiceSaleTypeOne(nameoffunction(0), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
+                    cevap = CashRegister.StartInvoiceSaleTypeOne(parametreler(0), parametreler(1), parametreler(2), parametreler(3), parametreler(4))
 
                 Case ResourceStrings.GetString480()
-                    cevap = CashRegister.StartTaxNumberSale(nameoffunction(0), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
+                    cevap = CashRegister.StartTaxNumberSale(parametreler(0), parametreler(1), parametreler(2), parametreler(3), parametreler(4))
 
                 Case ResourceStrings.GetString481()
                     ' Parameters are split on GetString360, so a parameter cannot hold that
                     ' sequence directly. It travels encoded as GetString361 and is restored here,
                     ' after the split. Every Replace of this form in the cases below follows the
                     ' same rule.
-                    cevap = CashRegister.NotAvailable2(nameoffunction(0), nameoffunction(1), Replace(nameoffunction(2), ResourceStrings.GetString361(), ResourceStrings.GetString360()))
+                    cevap = CashRegister.NotAvailable2(parametreler(0), parametreler(1), Replace(parametreler(2), ResourceStrings.GetString361(), ResourceStrings.GetString360()))
 
                 Case ResourceStrings.GetString482()
                     cevap = CashRegister.StartSaleTypeTwo()
@@ -384,21 +375,21 @@ FERIS:
                     cevap = CashRegister.NotAvailable3()
 
                 Case ResourceStrings.GetString484()
-                    cevap = CashRegister.NotAvailable(nameoffunction(0), nameoffunction(1), Replace(nameoffunction(2), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(3), nameoffunction(4), nameoffunction(5))
+                    cevap = CashRegister.NotAvailable(parametreler(0), parametreler(1), Replace(parametreler(2), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(3), parametreler(4), parametreler(5))
 
                 Case ResourceStrings.GetString485()
-                    cevap = CashRegister.NotAvailable5(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()))
+                    cevap = CashRegister.NotAvailable5(Replace(parametreler(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()))
 
                 Case ResourceStrings.GetString486()
-                    cevap = CashRegister.NotAvailable4(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()))
+                    cevap = CashRegister.NotAvailable4(Replace(parametreler(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()))
 
                 Case ResourceStrings.GetString487()
                     ' Parameter 1 is never read and GetString4 is passed instead, but the caller
                     ' must still send a slot for it, because the following indexes count it.
-                    cevap = CashRegister.AddSaleItem(nameoffunction(0), ResourceStrings.GetString4(), Replace(nameoffunction(2), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(3), Replace(nameoffunction(4), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(5), nameoffunction(6), Replace(nameoffunction(7), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(8))
+                    cevap = CashRegister.AddSaleItem(parametreler(0), ResourceStrings.GetString4(), Replace(parametreler(2), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(3), Replace(parametreler(4), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(5), parametreler(6), Replace(parametreler(7), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(8))
 
                 Case ResourceStrings.GetString488()
-                    cevap = CashRegister.NotAvailable(nameoffunction(0), ResourceStrings.GetString4(), Replace(nameoffunction(2), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(3), Replace(nameoffunction(4), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(5), nameoffunction(6))
+                    cevap = CashRegister.NotAvailable(parametreler(0), ResourceStrings.GetString4(), Replace(parametreler(2), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(3), Replace(parametreler(4), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(5), parametreler(6))
 
                 Case ResourceStrings.GetString489()
                     cevap = CashRegister.FlushSaleItems()
@@ -416,63 +407,63 @@ FERIS:
                     cevap = CashRegister.GetRemainingAmount()
 
                 Case ResourceStrings.GetString494()
-                    cevap = CashRegister.DeleteSaleItem(nameoffunction(0))
+                    cevap = CashRegister.DeleteSaleItem(parametreler(0))
 
                 Case ResourceStrings.GetString495()
-                    cevap = CashRegister.NotAvailable(nameoffunction(0), nameoffunction(1))
+                    cevap = CashRegister.NotAvailable(parametreler(0), parametreler(1))
 
                 Case ResourceStrings.GetString496()
-                    cevap = CashRegister.NotAvailable6(nameoffunction(0))
+                    cevap = CashRegister.NotAvailable6(parametreler(0))
 
                 Case ResourceStrings.GetString497()
-                    cevap = CashRegister.NotAvailable3(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1))
+                    cevap = CashRegister.NotAvailable3(Replace(parametreler(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(1))
 
                 Case ResourceStrings.GetString498()
-                    cevap = CashRegister.NotAvailable(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()))
+                    cevap = CashRegister.NotAvailable(Replace(parametreler(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()))
 
                 Case ResourceStrings.GetString499()
-                    cevap = CashRegister.GetErrorText(nameoffunction(0))
+                    cevap = CashRegister.GetErrorText(parametreler(0))
 
                 Case ResourceStrings.GetString500()
-                    cevap = CashRegister.AddSaleItemSimple(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
+                    cevap = CashRegister.AddSaleItemSimple(Replace(parametreler(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(1), parametreler(2), parametreler(3), parametreler(4))
 
                 Case ResourceStrings.GetString501()
                     ' The second and third driver arguments are fixed at 0, so parameter 1 becomes
                     ' the fourth driver argument.
-                    cevap = CashRegister.CompletePayment(nameoffunction(0), 0, 0, Replace(nameoffunction(1), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(2), nameoffunction(3), nameoffunction(4), nameoffunction(5))
+                    cevap = CashRegister.CompletePayment(parametreler(0), 0, 0, Replace(parametreler(1), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(2), parametreler(3), parametreler(4), parametreler(5))
 
                 Case ResourceStrings.GetString502()
-                    cevap = CashRegister.AddSaleItemAlt(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4), nameoffunction(5), nameoffunction(6))
+                    cevap = CashRegister.AddSaleItemAlt(Replace(parametreler(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(1), parametreler(2), parametreler(3), parametreler(4), parametreler(5), parametreler(6))
 
                 Case ResourceStrings.GetString503()
-                    cevap = CashRegister.AddSaleItemAltTwo(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4), nameoffunction(5))
+                    cevap = CashRegister.AddSaleItemAltTwo(Replace(parametreler(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(1), parametreler(2), parametreler(3), parametreler(4), parametreler(5))
 
                 Case ResourceStrings.GetString504()
-                    cevap = CashRegister.NotAvailable3(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
+                    cevap = CashRegister.NotAvailable3(Replace(parametreler(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(1), parametreler(2), parametreler(3), parametreler(4))
 
                 Case ResourceStrings.GetString505()
-                    cevap = CashRegister.NotAvailable10(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
+                    cevap = CashRegister.NotAvailable10(Replace(parametreler(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(1), parametreler(2), parametreler(3), parametreler(4))
 
                 Case ResourceStrings.GetString506()
-                    cevap = CashRegister.NotAvailable2(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
+                    cevap = CashRegister.NotAvailable2(Replace(parametreler(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(1), parametreler(2), parametreler(3), parametreler(4))
 
                 Case ResourceStrings.GetString507()
-                    cevap = CashRegister.NotAvailable9(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
+                    cevap = CashRegister.NotAvailable9(Replace(parametreler(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(1), parametreler(2), parametreler(3), parametreler(4))
 
                 Case ResourceStrings.GetString508()
-                    cevap = CashRegister.NotAvailable6(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
+                    cevap = CashRegister.NotAvailable6(Replace(parametreler(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(1), parametreler(2), parametreler(3), parametreler(4))
 
                 Case ResourceStrings.GetString509()
-                    cevap = CashRegister.NotAvailable5(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
+                    cevap = CashRegister.NotAvailable5(Replace(parametreler(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(1), parametreler(2), parametreler(3), parametreler(4))
 
                 Case ResourceStrings.GetString510()
-                    cevap = CashRegister.NotAvailable(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
+                    cevap = CashRegister.NotAvailable(Replace(parametreler(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(1), parametreler(2), parametreler(3), parametreler(4))
 
                 Case ResourceStrings.GetString511()
-                    cevap = CashRegister.NotAvailable7(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
+                    cevap = CashRegister.NotAvailable7(Replace(parametreler(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(1), parametreler(2), parametreler(3), parametreler(4))
 
                 Case ResourceStrings.GetString512()
-                    cevap = CashRegister.NotAvailable8(Replace(nameoffunction(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
+                    cevap = CashRegister.NotAvailable8(Replace(parametreler(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(1), parametreler(2), parametreler(3), parametreler(4))
 
                 Case ResourceStrings.GetString513()
                     cevap = CashRegister.XReport()
@@ -484,36 +475,36 @@ FERIS:
                     cevap = CashRegister.GetErrorDetail()
 
                 Case ResourceStrings.GetString516()
-                    cevap = CashRegister.NotAvailable2(nameoffunction(0))
+                    cevap = CashRegister.NotAvailable2(parametreler(0))
 
                 Case ResourceStrings.GetString517()
-                    cevap = CashRegister.NotAvailable4(nameoffunction(0), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4))
+                    cevap = CashRegister.NotAvailable4(parametreler(0), parametreler(1), parametreler(2), parametreler(3), parametreler(4))
 
                 Case ResourceStrings.GetString518()
-                    cevap = CashRegister.PrintEruCopyAlt(nameoffunction(0), nameoffunction(1), nameoffunction(2))
+                    cevap = CashRegister.PrintEruCopyAlt(parametreler(0), parametreler(1), parametreler(2))
 
                 Case ResourceStrings.GetString519()
-                    cevap = CashRegister.GetFiscalMemoryZNo(nameoffunction(0), nameoffunction(1))
+                    cevap = CashRegister.GetFiscalMemoryZNo(parametreler(0), parametreler(1))
 
                 Case ResourceStrings.GetString520()
-                    cevap = CashRegister.GetFiscalMemoryDate(nameoffunction(0), nameoffunction(1))
+                    cevap = CashRegister.GetFiscalMemoryDate(parametreler(0), parametreler(1))
 
                 Case ResourceStrings.GetString521()
-                    cevap = CashRegister.NotAvailable(nameoffunction(0), nameoffunction(1), nameoffunction(2))
+                    cevap = CashRegister.NotAvailable(parametreler(0), parametreler(1), parametreler(2))
 
                 Case ResourceStrings.GetString522()
-                    cevap = CashRegister.PrintReportLine(nameoffunction(0))
+                    cevap = CashRegister.PrintReportLine(parametreler(0))
 
                 Case ResourceStrings.GetString523()
-                    cevap = CashRegister.NotAvailable(nameoffunction(0), nameoffunction(1), nameoffunction(2), nameoffunction(3))
+                    cevap = CashRegister.NotAvailable(parametreler(0), parametreler(1), parametreler(2), parametreler(3))
 
                 Case ResourceStrings.GetString524()
-                    cevap = CashRegister.SetSaleLimit(nameoffunction(0))
+                    cevap = CashRegister.SetSaleLimit(parametreler(0))
 
                 Case ResourceStrings.GetString525()
                     ' Needs at least ten parameters. Fewer throw IndexOutOfRangeException, which
                     ' is returned as the reply.
-                    cevap = CashRegister.NotAvailable(nameoffunction(0), nameoffunction(1), nameoffunction(2), nameoffunction(3), nameoffunction(4), nameoffunction(5), nameoffunction(6), nameoffunction(7), nameoffunction(8), nameoffunction(9))
+                    cevap = CashRegister.NotAvailable(parametreler(0), parametreler(1), parametreler(2), parametreler(3), parametreler(4), parametreler(5), parametreler(6), parametreler(7), parametreler(8), parametreler(9))
 
                 Case ResourceStrings.GetString526()
                     cevap = CashRegister.GetActiveAcquirers()
@@ -528,11 +519,11 @@ FERIS:
                     cevap = CashRegister.NotAvailable()
 
                 Case ResourceStrings.GetString530()
-                    cevap = CashRegister.NotAvailable3(nameoffunction(0))
+                    cevap = CashRegister.NotAvailable3(parametreler(0))
 
                 Case ResourceStrings.GetString531()
                     ' Login's result is turned into text so every case returns a String.
-                    cevap = CashRegister.Login(nameoffunction(0), nameoffunction(1)).ToString
+                    cevap = CashRegister.Login(parametreler(0), parametreler(1)).ToString
 
                 Case ResourceStrings.GetString532()
                     cevap = CashRegister.Logout()
@@ -540,7 +531,7 @@ FERIS:
                 Case Else
                     ' An unknown name is answered with GetString533 followed by the name as
                     ' received.
-                    cevap = ResourceStrings.GetString533() + _paramcevap
+                    cevap = ResourceStrings.GetString533() + komutAdi
             End Select
             ' Both driver replies are reported to the caller as the single value GetString57.
             If (cevap = ResourceStrings.GetString534()) Or (cevap = ResourceStrings.GetString535()) Then
