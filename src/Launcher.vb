@@ -425,7 +425,7 @@ FERIS:
                     cevap = CashRegister.GetErrorText(parametreler(0))
 
                 Case ResourceStrings.GetString500()
-                    cevap = CashRegister.AddSaleItemSimple(Replace(parametreler(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(1), parametreler(2), parametreler(3), parametreler(4))
+                    cevap = CashRegister.CompleteCardPayment(Replace(parametreler(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(1), parametreler(2), parametreler(3), parametreler(4))
 
                 Case ResourceStrings.GetString501()
                     ' The second and third driver arguments are fixed at 0, so parameter 1 becomes
@@ -433,10 +433,10 @@ FERIS:
                     cevap = CashRegister.CompletePayment(parametreler(0), 0, 0, Replace(parametreler(1), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(2), parametreler(3), parametreler(4), parametreler(5))
 
                 Case ResourceStrings.GetString502()
-                    cevap = CashRegister.AddSaleItemAlt(Replace(parametreler(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(1), parametreler(2), parametreler(3), parametreler(4), parametreler(5), parametreler(6))
+                    cevap = CashRegister.CompleteCashPayment(Replace(parametreler(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(1), parametreler(2), parametreler(3), parametreler(4), parametreler(5), parametreler(6))
 
                 Case ResourceStrings.GetString503()
-                    cevap = CashRegister.AddSaleItemAltTwo(Replace(parametreler(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(1), parametreler(2), parametreler(3), parametreler(4), parametreler(5))
+                    cevap = CashRegister.CompleteFoodVoucherPayment(Replace(parametreler(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(1), parametreler(2), parametreler(3), parametreler(4), parametreler(5))
 
                 Case ResourceStrings.GetString504()
                     cevap = CashRegister.NotAvailable3(Replace(parametreler(0), ResourceStrings.GetString361(), ResourceStrings.GetString360()), parametreler(1), parametreler(2), parametreler(3), parametreler(4))

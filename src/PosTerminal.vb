@@ -242,7 +242,7 @@ Public Class PosTerminal
     End Function
 
     Public Overrides Function InitializeTerminal(comport As String, baudrate As String, cihazindeks As String, uid As String, pwd As String) As String
-        Launcher.sonuc = Inpos.InposExt.Initialize(56276, cihazindeks.ToUpper, baudrate.Replace(ResourceStrings.GetString358(), ResourceStrings.GetString4()), CUShort(ResourceStrings.GetString544()), 4000)
+        Launcher.sonuc = Inpos.InposExt.Initialize(Launcher.inposuygualamano, cihazindeks.ToUpper, baudrate.Replace(ResourceStrings.GetString358(), ResourceStrings.GetString4()), CUShort(ResourceStrings.GetString544()), 4000)
         Inpos.InposExt.SetEcrStateCallback(AddressOf StateCallback)
         Return AsResult(Launcher.sonuc)
     End Function
@@ -312,7 +312,6 @@ Public Class PosTerminal
 
     Public Overrides Function AddSaleItem(stokadi As String, stokkodu As String, miktar As String, kisim As String, brmtutar As String, stoktipi As String, vkdv As String, stokbirimi As String, birimadeti As String) As String
         Dim sTotals As New InposEcrSaleTotals()
-        Dim recordedItems As Integer = 0
 
         ' When sepetsatis is false the item goes straight to the device. When it is true the item
         ' goes through the batch buffer.
@@ -346,7 +345,6 @@ Public Class PosTerminal
             End If
 
             Launcher.sonuc = Inpos.InposExt.AddMultipleSaleItems(Me.timeout, saleItems, sTotals)
-            If (Launcher.sonuc = 0) Then recordedItems = saleItems.count
         End If
         ' The count is reset in both modes, so every basket call sends a batch holding only the
         ' item just added. FlushSaleItems sends the buffer with whatever count it has at that
@@ -451,11 +449,9 @@ Public Class PosTerminal
     Public Overrides Function CompletePayment(odemetipi As String, tutar As String, siraNo As String, toplam As String, kartNo As String, bankaKodu As String, kartAdi As String, ekBilgi As String) As String
         Dim sTotals As New Inpos.InposEcrSaleTotals()
         Dim exterror As New InposExtError()
-        Dim inposTotals As New Inpos.InposEcrSaleTotalsExt()
         Dim sstate As Inpos.InposEcrSaleState
         Dim ecrstate As Inpos.InposEcrState
         Dim totlastamount As Double = 0
-        Dim testnakitamount As Double = 0
 
         'EndSale in calismadigi durumlarda cekilecek nakit tutarina esit olmasi icin
         Dim avansTutar As Double = GetRemainingAmount()
@@ -594,20 +590,20 @@ Public Class PosTerminal
         Return ResourceStrings.GetString542()
     End Function
 
-    Public Overrides Function AddSaleItemSimple(stokkodu As String, miktar As String, mycaut As String, brmtutar As String, kisim As String) As String
-        Return CompletePayment(1, 0, stokkodu, stokkodu, miktar, mycaut, brmtutar, kisim)
+    Public Overrides Function CompleteCardPayment(toplam As String, kartNo As String, bankaKodu As String, kartAdi As String, ekBilgi As String) As String
+        Return CompletePayment(Launcher.PaymentType.KrediKarti, 0, toplam, toplam, kartNo, bankaKodu, kartAdi, ekBilgi)
     End Function
 
-    Public Overrides Function AddSaleItemAlt(stokkodu As String, miktar As String, mycaut As String, brmtutar As String, kisim As String, stoktipi As String, tutar As String) As String
-        Return CompletePayment(0, miktar, stokkodu, stokkodu, brmtutar, kisim, stoktipi, tutar)
+    Public Overrides Function CompleteCashPayment(toplam As String, tutar As String, mycaut As String, kartNo As String, bankaKodu As String, kartAdi As String, ekBilgi As String) As String
+        Return CompletePayment(Launcher.PaymentType.Nakit, tutar, toplam, toplam, kartNo, bankaKodu, kartAdi, ekBilgi)
     End Function
 
     Public Overrides Function NotAvailable(stokkodu As String, miktar As String, mycaut As String, brmtutar As String, kisim As String) As String
         Return ResourceStrings.GetString542()
     End Function
 
-    Public Overrides Function AddSaleItemAltTwo(stokkodu As String, miktar As String, mycaut As String, brmtutar As String, kisim As String, stoktipi As String) As String
-        Return CompletePayment(2, 0, stokkodu, stokkodu, mycaut, brmtutar, kisim, stoktipi)
+    Public Overrides Function CompleteFoodVoucherPayment(toplam As String, miktar As String, kartNo As String, bankaKodu As String, kartAdi As String, ekBilgi As String) As String
+        Return CompletePayment(Launcher.PaymentType.FoodVoucher, 0, toplam, toplam, kartNo, bankaKodu, kartAdi, ekBilgi)
     End Function
 
     Public Overrides Function NotAvailable6(stokkodu As String, miktar As String, mycaut As String, brmtutar As String, kisim As String) As String

@@ -66,10 +66,10 @@ Public MustInherit Class TerminalBase
     Public MustOverride Function NotAvailable3() As String
     Public MustOverride Function NotAvailable5(mycaut_no As String) As String
     Public MustOverride Function NotAvailable4(Cihaz_id As String) As String
-    Public MustOverride Function AddSaleItemSimple(stokkodu As String, miktar As String, mycaut As String, brmtutar As String, kisim As String) As String
-    Public MustOverride Function AddSaleItemAlt(stokkodu As String, miktar As String, mycaut As String, brmtutar As String, kisim As String, stoktipi As String, tutar As String) As String
+    Public MustOverride Function CompleteCardPayment(toplam As String, kartNo As String, bankaKodu As String, kartAdi As String, ekBilgi As String) As String
+    Public MustOverride Function CompleteCashPayment(toplam As String, tutar As String, mycaut As String, kartNo As String, bankaKodu As String, kartAdi As String, ekBilgi As String) As String
     Public MustOverride Function NotAvailable(stokkodu As String, miktar As String, mycaut As String, brmtutar As String, kisim As String) As String
-    Public MustOverride Function AddSaleItemAltTwo(stokkodu As String, miktar As String, mycaut As String, brmtutar As String, kisim As String, stoktipi As String) As String
+    Public MustOverride Function CompleteFoodVoucherPayment(toplam As String, miktar As String, kartNo As String, bankaKodu As String, kartAdi As String, ekBilgi As String) As String
     Public MustOverride Function NotAvailable6(stokkodu As String, miktar As String, mycaut As String, brmtutar As String, kisim As String) As String
     Public MustOverride Function NotAvailable2(stokkodu As String, miktar As String, mycaut As String, brmtutar As String, kisim As String) As String
     Public MustOverride Function NotAvailable10(stokkodu As String, miktar As String, mycaut As String, brmtutar As String, kisim As String) As String

@@ -95,9 +95,6 @@ Public Structure InposEcrSaleTotals
     Public amountToPay As Long
 End Structure
 
-Public Class InposEcrSaleTotalsExt
-End Class
-
 Public Structure InposEcrReceipt
     Public receiptNo As UInteger
     Public zNo As UInteger
