@@ -7,7 +7,7 @@ Partial Class AmountForm
     ''' department rows of the form.
     ''' </summary>
     Public Sub LoadRecords()
-        Dim dtSettingsCrypted As String = Launcher.HandleCommand(ResourceStrings.GetString429())
+        Dim dtTaxGroups As String = Launcher.HandleCommand(ResourceStrings.GetString429())
         Dim dtSettings() As String = Launcher.HandleCommand(ResourceStrings.GetString430()).Split({ResourceStrings.GetString400()}, StringSplitOptions.None)
 
         ' A single element means the record separator was absent. Launcher.deps and the controls
@@ -54,14 +54,14 @@ Partial Class AmountForm
         ' The first eight fields of the tax-group reply become the choices offered in every
         ' department combo. A reply with fewer than eight fields throws here, before any combo is
         ' cleared.
-        Dim depbolumleri As String() = {dtSettingsCrypted.Split({ResourceStrings.GetString401()}, StringSplitOptions.None)(0),
-                                        dtSettingsCrypted.Split({ResourceStrings.GetString401()}, StringSplitOptions.None)(1),
-                                        dtSettingsCrypted.Split({ResourceStrings.GetString401()}, StringSplitOptions.None)(2),
-                                        dtSettingsCrypted.Split({ResourceStrings.GetString401()}, StringSplitOptions.None)(3),
-                                        dtSettingsCrypted.Split({ResourceStrings.GetString401()}, StringSplitOptions.None)(4),
-                                        dtSettingsCrypted.Split({ResourceStrings.GetString401()}, StringSplitOptions.None)(5),
-                                        dtSettingsCrypted.Split({ResourceStrings.GetString401()}, StringSplitOptions.None)(6),
-                                        dtSettingsCrypted.Split({ResourceStrings.GetString401()}, StringSplitOptions.None)(7)}
+        Dim depbolumleri As String() = {dtTaxGroups.Split({ResourceStrings.GetString401()}, StringSplitOptions.None)(0),
+                                        dtTaxGroups.Split({ResourceStrings.GetString401()}, StringSplitOptions.None)(1),
+                                        dtTaxGroups.Split({ResourceStrings.GetString401()}, StringSplitOptions.None)(2),
+                                        dtTaxGroups.Split({ResourceStrings.GetString401()}, StringSplitOptions.None)(3),
+                                        dtTaxGroups.Split({ResourceStrings.GetString401()}, StringSplitOptions.None)(4),
+                                        dtTaxGroups.Split({ResourceStrings.GetString401()}, StringSplitOptions.None)(5),
+                                        dtTaxGroups.Split({ResourceStrings.GetString401()}, StringSplitOptions.None)(6),
+                                        dtTaxGroups.Split({ResourceStrings.GetString401()}, StringSplitOptions.None)(7)}
 
         Dep1ComboBox.Items.Clear()
         Dep2ComboBox.Items.Clear()
@@ -189,7 +189,7 @@ Partial Class AmountForm
     ''' The three amounts go out unformatted. The character used to join them is first replaced
     ''' inside each amount, so a typed value cannot add a fourth field.
     ''' </summary>
-    Private Sub BuildSummaryText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button44.Click
+    Private Sub SendEruCopyFromAmountBoxes(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button44.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString435() & Replace(UsdAmountBox.Text, ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString360() & Replace(EurAmountBox.Text, ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString360() & Replace(GbpAmountBox.Text, ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
@@ -235,30 +235,30 @@ Partial Class AmountForm
     End Sub
 
     ''' <summary>
-    ''' Sends the same command as RebuildCombinedReport.
+    ''' Sends the same command as RepeatEruCopy.
     ''' </summary>
-    Private Sub BuildCombinedReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button58.Click
+    Private Sub SendEruCopy(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button58.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString444() & TextBox8.Text & ResourceStrings.GetString360() & TextBox2.Text & ResourceStrings.GetString360() & TextBox6.Text & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
 
     End Sub
 
-    Private Sub ReportStatus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button59.Click
+    Private Sub SendXReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button59.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString445())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub ReportAlternateStatus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button49.Click
+    Private Sub SendZReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button49.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString446())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub RebuildCombinedReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button51.Click
+    Private Sub RepeatEruCopy(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button51.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString444() & TextBox8.Text & ResourceStrings.GetString360() & TextBox2.Text & ResourceStrings.GetString360() & TextBox6.Text & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub ReportCustomNote(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button34.Click
+    Private Sub ReportErrorText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button34.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString447() & PaymentAmountTextBox.Text & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
@@ -289,7 +289,7 @@ Partial Class AmountForm
         End If
     End Sub
 
-    Private Sub ReportTextField(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button55.Click
+    Private Sub SendRawCommand(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button55.Click
         ' The whole text box content is sent as the command string.
         Launcher.sonuc = Launcher.HandleCommand(CodeTextBox.Text)
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
@@ -319,7 +319,7 @@ Partial Class AmountForm
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub ReportFormattedAmount(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button45.Click
+    Private Sub SendReportLine(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button45.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString454() & OkcMessage1Box.Text & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Me.Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
@@ -328,7 +328,7 @@ Partial Class AmountForm
         LoadRecords()
     End Sub
 
-    Private Sub ReportSelectedItem(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button57.Click
+    Private Sub SendSaleLimit(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button57.Click
         ' Unlike the other handlers, the log records the value sent rather than the device reply.
         ' Launcher.sonuc is still updated.
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString455() & ReceiptLimitTextBox.Text & ResourceStrings.GetString362())

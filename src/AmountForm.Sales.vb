@@ -11,7 +11,7 @@ Partial Public Class AmountForm
     Friend WithEvents EurAmountBox As TextBox
     Friend WithEvents UsdAmountBox As TextBox
 
-    Private Sub OnClearAmountClick(ByVal sender As Object, ByVal e As EventArgs) Handles ActionButton2.Click
+    Private Sub OnStartSaleClick(ByVal sender As Object, ByVal e As EventArgs) Handles ActionButton2.Click
         ' The cleared field gets a chance to repaint before the command runs, because the call
         ' holds the UI thread until its reply comes back.
         Me.PaymentAmountTextBox.Text = 0
@@ -22,19 +22,19 @@ Partial Public Class AmountForm
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnSaleReceiptClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button9.Click
+    Private Sub OnCardPaymentClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button9.Click
         ' Field separator occurrences in the amount are replaced so the amount stays a single
         ' field. The message boxes are sent as typed.
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString359() & Replace(Me.PaymentAmountTextBox.Text, ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString360() & Launcher.anlikdoviz & ResourceStrings.GetString360() & Me.OkcMessage1Box.Text & ResourceStrings.GetString360() & Me.OkcMessage2Box.Text & ResourceStrings.GetString360() & Me.OkcMessage3Box.Text & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnPingTerminalClick(ByVal sender As Object, ByVal e As EventArgs) Handles ActionButton17.Click
+    Private Sub OnLogoutClick(ByVal sender As Object, ByVal e As EventArgs) Handles ActionButton17.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString363())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnPaymentWithDateClick(ByVal sender As Object, ByVal e As EventArgs) Handles ExtraButton1.Click
+    Private Sub OnStartInvoiceSaleClick(ByVal sender As Object, ByVal e As EventArgs) Handles ExtraButton1.Click
         Me.PaymentAmountTextBox.Text = 0
         Application.DoEvents()
         ' Always sends today's local date with the time dropped, not a date chosen by the user.
@@ -42,21 +42,21 @@ Partial Public Class AmountForm
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnRefundWithDateClick(ByVal sender As Object, ByVal e As EventArgs) Handles ActionButton14.Click
+    Private Sub OnStartInvoiceSaleTypeOneClick(ByVal sender As Object, ByVal e As EventArgs) Handles ActionButton14.Click
         Me.PaymentAmountTextBox.Text = 0
         Application.DoEvents()
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString366() & Me.TcvdNumberTextBox.Text & ResourceStrings.GetString360() & Me.SerialTextBox.Text & ResourceStrings.GetString360() & Me.SequenceTextBox.Text & ResourceStrings.GetString360() & Now.Date.ToString(ResourceStrings.GetString365()) & ResourceStrings.GetString360() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnVoidWithDateClick(ByVal sender As Object, ByVal e As EventArgs) Handles ActionButton15.Click
+    Private Sub OnStartTaxNumberSaleClick(ByVal sender As Object, ByVal e As EventArgs) Handles ActionButton15.Click
         Me.PaymentAmountTextBox.Text = 0
         Application.DoEvents()
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString367() & Me.TcvdNumberTextBox.Text & ResourceStrings.GetString360() & Me.SerialTextBox.Text & ResourceStrings.GetString360() & Me.SequenceTextBox.Text & ResourceStrings.GetString360() & Now.Date.ToString(ResourceStrings.GetString365()) & ResourceStrings.GetString360() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnCheckStatusClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button4.Click
+    Private Sub OnGetBalanceClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button4.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString368())
         ' A reply equal to GetString57 counts as success and is not logged. Any reply, success or
         ' not, is written into the amount field.
@@ -66,19 +66,19 @@ Partial Public Class AmountForm
         Me.PaymentAmountTextBox.Text = Launcher.sonuc
     End Sub
 
-    Private Sub OnSaleWithCurrencyClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button37.Click
+    Private Sub OnCashPaymentClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button37.Click
         ' If no bank transfer entry is selected, SelectedValue is Nothing and this field goes out
         ' empty.
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString370() & Replace(Me.PaymentAmountTextBox.Text, ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString371() & Me.BankTransferCombo.SelectedValue & ResourceStrings.GetString360() & Launcher.anlikdoviz & ResourceStrings.GetString360() & Me.OkcMessage1Box.Text & ResourceStrings.GetString360() & Me.OkcMessage2Box.Text & ResourceStrings.GetString360() & Me.OkcMessage3Box.Text & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnForeignSaleClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button10.Click
+    Private Sub OnFoodVoucherPaymentClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button10.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString372() & Replace(Me.PaymentAmountTextBox.Text, ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString360() & Me.MealVoucherCombo.SelectedValue & ResourceStrings.GetString360() & Launcher.anlikdoviz & ResourceStrings.GetString360() & Me.OkcMessage1Box.Text & ResourceStrings.GetString360() & Me.OkcMessage2Box.Text & ResourceStrings.GetString360() & Me.OkcMessage3Box.Text & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnDiscountApplyClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button3.Click
+    Private Sub OnDepartment1SaleClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button3.Click
         ' FormatNumber requires numeric text, so anything else is reported and not sent. It fixes
         ' two decimals, so 7.5 becomes "7.50" in a culture that uses '.' as the decimal mark. The
         ' separator replacement runs after formatting.
@@ -87,7 +87,7 @@ Partial Public Class AmountForm
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnDiscountRefundClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button20.Click
+    Private Sub OnDepartment2SaleClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button20.Click
         If Not IsNumeric(Me.DepartmentAmountTextBox.Text) Then Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString389()) : Return
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString374() & Replace(FormatNumber(Me.DepartmentAmountTextBox.Text, 2), ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString371() & Launcher.indirim.tip & ResourceStrings.GetString360() & Launcher.indirim.tutar & ResourceStrings.GetString360() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
@@ -118,27 +118,27 @@ Partial Public Class AmountForm
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString382())
     End Sub
 
-    Private Sub OnDiscountVariantClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button28.Click
-        ' Unlike the other discount handlers, this one joins the amount and the discount type with
-        ' GetString384 instead of GetString371.
+    Private Sub OnDepartment3SaleClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button28.Click
+        ' Unlike the other department handlers, this one joins the amount and the discount type
+        ' with GetString384 instead of GetString371.
         If Not IsNumeric(Me.DepartmentAmountTextBox.Text) Then Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString389()) : Return
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString383() & Replace(FormatNumber(Me.DepartmentAmountTextBox.Text, 2), ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString384() & Launcher.indirim.tip & ResourceStrings.GetString360() & Launcher.indirim.tutar & ResourceStrings.GetString360() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnDiscountCancelClick(ByVal sender As Object, ByVal e As EventArgs) Handles ExtraButton2.Click
+    Private Sub OnDepartment4SaleClick(ByVal sender As Object, ByVal e As EventArgs) Handles ExtraButton2.Click
         If Not IsNumeric(Me.DepartmentAmountTextBox.Text) Then Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString389()) : Return
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString385() & Replace(FormatNumber(Me.DepartmentAmountTextBox.Text, 2), ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString371() & Launcher.indirim.tip & ResourceStrings.GetString360() & Launcher.indirim.tutar & ResourceStrings.GetString360() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnDiscountAdvanceClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button30.Click
+    Private Sub OnDepartment5SaleClick(ByVal sender As Object, ByVal e As EventArgs) Handles Button30.Click
         If Not IsNumeric(Me.DepartmentAmountTextBox.Text) Then Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString389()) : Return
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString386() & Replace(FormatNumber(Me.DepartmentAmountTextBox.Text, 2), ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString371() & Launcher.indirim.tip & ResourceStrings.GetString360() & Launcher.indirim.tutar & ResourceStrings.GetString360() & Launcher.anlikdoviz & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnSendTextClick(ByVal sender As Object, ByVal e As EventArgs) Handles ActionButton1.Click
+    Private Sub OnLoginClick(ByVal sender As Object, ByVal e As EventArgs) Handles ActionButton1.Click
         Application.DoEvents()
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString387() & Me.CashierCodeComboBox.Text & ResourceStrings.GetString360() & Me.CashierPasswordTextBox.Text & ResourceStrings.GetString362())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
@@ -187,7 +187,7 @@ Partial Public Class AmountForm
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub
 
-    Private Sub OnPrintStatusClick(ByVal sender As Object, ByVal e As EventArgs) Handles ActionButton21.Click
+    Private Sub OnGetReceiptNumberClick(ByVal sender As Object, ByVal e As EventArgs) Handles ActionButton21.Click
         Launcher.sonuc = Launcher.HandleCommand(ResourceStrings.GetString396())
         Launcher.UpdateStatusAndLog(Name & ResourceStrings.GetString358() & Launcher.sonuc)
     End Sub

@@ -1,7 +1,7 @@
 Partial Public Class AmountForm
     Inherits System.Windows.Forms.Form
 
-    Private Sub SendFullReport(sender As Object, e As System.EventArgs) Handles Button7.Click
+    Private Sub SendPayment(sender As Object, e As System.EventArgs) Handles Button7.Click
         ' Separators in the amount text are swapped for their substitute so the amount stays one
         ' argument. The message boxes are sent as typed.
         sonuc = HandleCommand(ResourceStrings.GetString402() & PaymentComboBox.Text & ResourceStrings.GetString403() & Replace(PaymentAmountTextBox.Text, ResourceStrings.GetString360(), ResourceStrings.GetString361()) & ResourceStrings.GetString360() & anlikdoviz & ResourceStrings.GetString360() & OkcMessage1Box.Text & ResourceStrings.GetString360() & OkcMessage2Box.Text & ResourceStrings.GetString360() & OkcMessage3Box.Text & ResourceStrings.GetString362())
@@ -13,7 +13,7 @@ Partial Public Class AmountForm
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 
-    Private Sub SendTotals(sender As Object, e As System.EventArgs) Handles Button36.Click
+    Private Sub SendStartSaleTypeTwo(sender As Object, e As System.EventArgs) Handles Button36.Click
         sonuc = HandleCommand(ResourceStrings.GetString405())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
@@ -46,13 +46,13 @@ Partial Public Class AmountForm
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 
-    Private Sub SendWithHeader(sender As Object, e As System.EventArgs) Handles ActionButton5.Click
+    Private Sub SendCloseTerminal(sender As Object, e As System.EventArgs) Handles ActionButton5.Click
         UpdateStatusAndLog(Name & ResourceStrings.GetString412())
         sonuc = HandleCommand(ResourceStrings.GetString413() & OkcSerialTextBox.Text & ResourceStrings.GetString362())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 
-    Private Sub SendDailyTotal(sender As Object, e As System.EventArgs) Handles Button6.Click
+    Private Sub SendFlushSaleItems(sender As Object, e As System.EventArgs) Handles Button6.Click
         sonuc = HandleCommand(ResourceStrings.GetString414())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
@@ -102,7 +102,7 @@ Partial Public Class AmountForm
         lookup = Nothing
     End Sub
 
-    Private Sub SendBalance(sender As Object, e As System.EventArgs) Handles Button26.Click
+    Private Sub SendPrintLine(sender As Object, e As System.EventArgs) Handles Button26.Click
         sonuc = HandleCommand(ResourceStrings.GetString415())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
@@ -114,14 +114,14 @@ Partial Public Class AmountForm
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 
-    Private Sub SendInputAmount(sender As Object, e As System.EventArgs) Handles Button33.Click
+    Private Sub SendDeleteSaleItem(sender As Object, e As System.EventArgs) Handles Button33.Click
         ' InputBox returns an empty string when cancelled, so the command is still sent, with an
         ' empty amount.
         sonuc = HandleCommand(ResourceStrings.GetString417() & InputBox(ResourceStrings.GetString418(), ResourceStrings.GetString419(), 0) & ResourceStrings.GetString362())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
 
-    Private Sub SendStatus(sender As Object, e As System.EventArgs) Handles Button27.Click
+    Private Sub SendGetErrorDetail(sender As Object, e As System.EventArgs) Handles Button27.Click
         sonuc = HandleCommand(ResourceStrings.GetString420())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
@@ -240,14 +240,14 @@ Partial Public Class AmountForm
                 End Try
             End Try
 
-            Dim posiçer As String = ResourceStrings.GetString4()
+            Dim kayitlar As String = ResourceStrings.GetString4()
 
             Try
                 For dr = 0 To deps.Length - 1
                     ' Each department becomes five fields joined by 401 and ended by 400, the same
                     ' record layout BindLookup parses. If an entry throws, the records built so
                     ' far are still sent.
-                    posiçer &= deps(dr).kdvid & ResourceStrings.GetString401() & deps(dr).kdvorani & ResourceStrings.GetString401() & deps(dr).isim & ResourceStrings.GetString401() & deps(dr).limit & ResourceStrings.GetString401() & deps(dr).IsFoodTax & ResourceStrings.GetString400()
+                    kayitlar &= deps(dr).kdvid & ResourceStrings.GetString401() & deps(dr).kdvorani & ResourceStrings.GetString401() & deps(dr).isim & ResourceStrings.GetString401() & deps(dr).limit & ResourceStrings.GetString401() & deps(dr).IsFoodTax & ResourceStrings.GetString400()
                 Next
             Catch ex As Exception
             End Try
@@ -255,8 +255,8 @@ Partial Public Class AmountForm
             ' The last one replaces every argument separator with its substitute, so no name or
             ' limit can split the payload, which is sent below as a single argument ahead of
             ' yoneticisifre.
-            posiçer = Replace(Replace(Replace(posiçer, ResourceStrings.GetString425(), 1), ResourceStrings.GetString426(), 0), ResourceStrings.GetString360(), ResourceStrings.GetString361())
-            Dim kaydetSonuc As String = HandleCommand(ResourceStrings.GetString427() & posiçer & ResourceStrings.GetString360() & yoneticisifre & ResourceStrings.GetString362())
+            kayitlar = Replace(Replace(Replace(kayitlar, ResourceStrings.GetString425(), 1), ResourceStrings.GetString426(), 0), ResourceStrings.GetString360(), ResourceStrings.GetString361())
+            Dim kaydetSonuc As String = HandleCommand(ResourceStrings.GetString427() & kayitlar & ResourceStrings.GetString360() & yoneticisifre & ResourceStrings.GetString362())
             UpdateStatusAndLog(Name & ResourceStrings.GetString358() & kaydetSonuc)
         Catch ex As Exception
             ' Only failures outside the inner catches reach the log, for example deps holding

@@ -34,7 +34,7 @@ Public Module TestSupport
     End Function
 
     ''' <summary>
-    ''' The first department button's command, as OnDiscountApplyClick builds it.
+    ''' The first department button's command, as OnDepartment1SaleClick builds it.
     ''' </summary>
     Public Function Sell(amount As String) As String
         Return HandleCommand(ResourceStrings.GetString373() & amount & ResourceStrings.GetString371() & Fields(indirim.tip, indirim.tutar, anlikdoviz) & ResourceStrings.GetString362())
