@@ -653,8 +653,6 @@ Public Class PosTerminal
             code = CStr(extError)
             If CInt(code) = 0 Then
                 Return ResourceStrings.GetString57()
-            ElseIf CInt(code) = 0 Then
-                Return ResourceStrings.GetString57()
             Else
                 Return code.ToString()
             End If
