@@ -116,7 +116,7 @@ Partial Public Class AmountForm
 
     Private Sub SendDeleteSaleItem(sender As Object, e As System.EventArgs) Handles Button33.Click
         ' InputBox returns an empty string when cancelled, so the command is still sent, with an
-        ' empty amount.
+        ' empty line number.
         sonuc = HandleCommand(ResourceStrings.GetString417() & InputBox(ResourceStrings.GetString418(), ResourceStrings.GetString419(), 0) & ResourceStrings.GetString362())
         UpdateStatusAndLog(Name & ResourceStrings.GetString358() & sonuc)
     End Sub
